@@ -77,6 +77,17 @@ Module WordControlSub
         CloseAllDocuments()
         QuitAppWord()
     End Function
+    '打开Word文档并使其成为活动文档
+    Public Sub ActivateDocument(ByRef filename As String)
+        On Error Resume Next
+        If IsNothing(MyAppWord) Then SetMyApplicationWord()
+        MyAppWord.Documents.Open(filename)
+    End Sub
+    '关闭所有已经打开的Word文档
+    Public Sub CloseAllDocuments()
+        On Error Resume Next
+        MyAppWord.Documents.Close()
+    End Sub
     '测试MyAppWord是否已没有用，如是则设为Nothing
     Public Sub ObjectCheckWord()
         On Error Resume Next

@@ -305,9 +305,9 @@ ErrExit:
 		On Error GoTo NonExit
 		If FolderName = vbNullString Then Exit Function
 		
-		' A path containing ":" or "\\" is used as given. Any other path is joined to folder 5
+		' A path containing ":" or "\\", or a rooted one, is used as given. Any other path is joined to folder 5
 		' (CSIDL_PERSONAL) with exactly one backslash between them.
-		If (InStr(FolderName, ":") <> 0) Or (InStr(FolderName, "\\") <> 0) Then
+		If (InStr(FolderName, ":") <> 0) Or (InStr(FolderName, "\\") <> 0) Or Path.IsPathRooted(FolderName) Then
 			s = FolderName
 		Else
 			ret = SHGetFolderPath(0, 5, 0, 0, pth.Value)
@@ -348,7 +348,7 @@ NonExit:
 		
 		If FileName = vbNullString Then Exit Function
 		
-		If (InStr(FileName, ":") <> 0) Or (InStr(FileName, "\\") <> 0) Then
+		If (InStr(FileName, ":") <> 0) Or (InStr(FileName, "\\") <> 0) Or Path.IsPathRooted(FileName) Then
 			s = FileName
 		Else
 			s = GetFolderPath(5)
