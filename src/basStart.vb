@@ -30,4 +30,20 @@ Module basStart
         ActivateQuestion()
         Return False
     End Function
+
+    ''' <summary>
+    ''' Grades the open task, as 次へ does before it closes the task. The exam's CheckQn leaves the
+    ''' result in Q1, which is returned.
+    ''' </summary>
+    Public Function GradeQuestion() As Boolean
+        EveCheckQuestion()
+        Select Case BunruiNo
+            Case 0 : CheckQ1(QuestionNo)
+            Case 1 : CheckQ2(QuestionNo)
+            Case 2 : CheckQ3(QuestionNo)
+            Case 3 : CheckQ4(QuestionNo)
+            Case 4 : CheckQ5(QuestionNo)
+        End Select
+        Return Q1
+    End Function
 End Module

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The question window at the bottom of the work area: the exam and task number, the task's text,
-''' and the button 次へ that closes the task and opens the next one.
+''' and the button 次へ that grades the task, closes it and opens the next one; after the last
+''' task it shows the score.
 ''' </summary>
 Public Class frmQuestion
     Inherits Form
@@ -8,6 +9,8 @@ Public Class frmQuestion
     Private ReadOnly lblNumber As New Label With {.Dock = DockStyle.Top, .Height = 24}
     Private ReadOnly txtQuestion As New TextBox With {.Dock = DockStyle.Fill, .Multiline = True, .ReadOnly = True, .TabStop = False, .ScrollBars = ScrollBars.Vertical}
     Private WithEvents btnNext As New Button With {.Text = "次へ", .Dock = DockStyle.Right, .Width = 100}
+    '正解した問題の数
+    Private Score As Integer
 
     Public Sub New()
         Text = My.Application.Info.Title
@@ -36,8 +39,10 @@ Public Class frmQuestion
     End Sub
 
     Private Sub btnNext_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnNext.Click
+        If GradeQuestion() Then Score += 1
         CloseQuestion()
         If QuestionNo + 1 >= CourceQuestionNum(BunruiNo) Then
+            MsgBoxNotice("採点結果：" & Score & " / " & CourceQuestionNum(BunruiNo) & " 問正解")
             Close()
             Exit Sub
         End If
