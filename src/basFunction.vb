@@ -130,7 +130,7 @@ QueryValueExError:
 		ret = RegOpenKeyEx(HKEY_LOCAL_MACHINE, sSubKeyName, 0, 1, phKey)
 		ret = QueryValueEx(phKey, sValueName, data)
 		
-		If (Not (data Is Nothing) And (data.ToString.IndexOf(".") <> 0)) Then
+		If (Not (data Is Nothing) AndAlso (data.ToString.IndexOf(".") <> 0)) Then
 			regtest = True
 		Else
 			regtest = False

@@ -7,6 +7,7 @@ Imports Microsoft.Win32
 Public Module Win32
     Private ReadOnly Keys As New Dictionary(Of Integer, RegistryKey)
     Private NextHandle As Integer = 1
+    Private Const KEY_SET_VALUE As Integer = &H2
 
     Private Function RootKey(ByVal hKey As Integer) As RegistryKey
         If Keys.ContainsKey(hKey) Then Return Keys(hKey)
@@ -28,7 +29,7 @@ Public Module Win32
         phkResult = 0
         Dim parent As RegistryKey = RootKey(hKey)
         If parent Is Nothing Then Return 6
-        Dim key As RegistryKey = parent.OpenSubKey(lpSubKey.TrimEnd("\"c), True)
+        Dim key As RegistryKey = parent.OpenSubKey(lpSubKey.TrimEnd("\"c), (samDesired And KEY_SET_VALUE) <> 0)
         If key Is Nothing Then Return 2
         phkResult = NewHandle(key)
         Return 0
@@ -38,9 +39,10 @@ Public Module Win32
         phkResult = 0
         Dim parent As RegistryKey = RootKey(hKey)
         If parent Is Nothing Then Return 6
-        Dim existed As Boolean = parent.OpenSubKey(lpSubKey.TrimEnd("\"c)) IsNot Nothing
-        phkResult = NewHandle(parent.CreateSubKey(lpSubKey.TrimEnd("\"c)))
-        lpdwDisposition = If(existed, 2, 1)
+        Dim key As RegistryKey = parent.OpenSubKey(lpSubKey.TrimEnd("\"c), True)
+        lpdwDisposition = If(key Is Nothing, 1, 2)
+        If key Is Nothing Then key = parent.CreateSubKey(lpSubKey.TrimEnd("\"c))
+        phkResult = NewHandle(key)
         Return 0
     End Function
 
@@ -149,7 +151,8 @@ Public Module Win32
             Case 39 : folder = Environment.SpecialFolder.MyPictures
             Case Else : Return &H80070057
         End Select
-        Dim path As String = Environment.GetFolderPath(folder, Environment.SpecialFolderOption.Create)
+        Dim path As String = Environment.GetFolderPath(folder)
+        IO.Directory.CreateDirectory(path)
         pszPath = path & Chr(0)
         Return 0
     End Function

@@ -24,6 +24,12 @@ Module ExamTask
         End Using
     End Sub
 
+    Public Function ReadOption(ByVal subKey As String, ByVal name As String) As Object
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(subKey)
+            Return key.GetValue(name)
+        End Using
+    End Function
+
     ''' <summary>Gives the open presentation a part, as the user's work leaves it in the file.</summary>
     Public Sub SetPart(ByVal name As String, ByVal xml As String)
         MyApp.ActivePresentation.Parts(name) = Encoding.UTF8.GetBytes("<?xml version=""1.0"" encoding=""UTF-8"" standalone=""yes""?>" & vbCrLf & xml)
