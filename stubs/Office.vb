@@ -341,12 +341,22 @@ Namespace Microsoft.Office.Core
 
     ''' <summary>The built-in properties: one looked up by name exists, empty until it is set.</summary>
     Public Class DocumentProperties
-        Inherits OfficeCollection(Of DocumentProperty)
+        Inherits BuiltInCollection(Of DocumentProperty)
+    End Class
 
-        Default Public Overrides ReadOnly Property Item(ByVal Index As Object) As DocumentProperty
+    ''' <summary>
+    ''' A collection of built-in items: one looked up by name exists, as the applications' built-in
+    ''' command bars and document properties do.
+    ''' </summary>
+    Public Class BuiltInCollection(Of T As New)
+        Inherits OfficeCollection(Of T)
+
+        Default Public Overrides ReadOnly Property Item(ByVal Index As Object) As T
             Get
-                If TypeOf Index Is String AndAlso Not List.Exists(Function(p) String.Equals(p.Name, Index, StringComparison.OrdinalIgnoreCase)) Then
-                    List.Add(New DocumentProperty With {.Name = Index})
+                If TypeOf Index Is String AndAlso Not List.Exists(Function(x) String.Equals(CObj(x).Name, Index, StringComparison.OrdinalIgnoreCase)) Then
+                    Dim added As Object = New T
+                    added.Name = Index
+                    List.Add(added)
                 End If
                 Return MyBase.Item(Index)
             End Get
@@ -363,19 +373,8 @@ Namespace Microsoft.Office.Core
         Public ReadOnly Property Controls As New OfficeCollection(Of CommandBarControl)
     End Class
 
-    ''' <summary>
-    ''' A bar looked up by name exists, as the applications' built-in bars do.
-    ''' </summary>
+    ''' <summary>A bar looked up by name exists, as the applications' built-in bars do.</summary>
     Public Class CommandBars
-        Inherits OfficeCollection(Of CommandBar)
-
-        Default Public Overrides ReadOnly Property Item(ByVal Index As Object) As CommandBar
-            Get
-                If TypeOf Index Is String AndAlso Not List.Exists(Function(b) String.Equals(b.Name, Index, StringComparison.OrdinalIgnoreCase)) Then
-                    List.Add(New CommandBar With {.Name = Index})
-                End If
-                Return MyBase.Item(Index)
-            End Get
-        End Property
+        Inherits BuiltInCollection(Of CommandBar)
     End Class
 End Namespace
