@@ -227,7 +227,7 @@ Namespace Microsoft.Office.Interop.PowerPoint
         End Function
 
         Private Function Register(ByVal p As Presentation) As Presentation
-            p.Windows.List.Add(New DocumentWindow With {.Presentation = p})
+            p.Windows.List.Add(New DocumentWindow)
             List.Add(p)
             Active = p
             Return p
@@ -330,7 +330,6 @@ Namespace Microsoft.Office.Interop.PowerPoint
     End Class
 
     Public Class DocumentWindow
-        Public Property Presentation As Presentation
         Public Property BlackAndWhite As MsoTriState
         Public Property Left As Single
         Public Property Top As Single
