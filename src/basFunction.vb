@@ -804,12 +804,12 @@ ErrExit:
 		Dim str1 As String = ""
 		Dim str2 As String = ".zip"
 		
-		strExample = FullPathFileName.ToLower
-		str1 = System.IO.Path.GetExtension(strExample)
-		' Only .xlsx and .docx are copied to a path with the extension replaced by .zip. That copy
-		' is deleted at the end. Any other file is opened in place through its lowercased path.
+		strExample = FullPathFileName
+		str1 = System.IO.Path.GetExtension(strExample).ToLower
+		' Only .xlsx and .docx (in any case) are copied to a path with the extension replaced by .zip.
+		' That copy is deleted at the end. Any other file is opened in place.
 		If str1 = ".xlsx" Or str1 = ".docx" Then
-			strExample = strExample.Replace(str1, str2)
+			strExample = System.IO.Path.ChangeExtension(strExample, str2)
 			FileCopy(FullPathFileName, strExample)
 		End If
 		Dim zfis As java.io.FileInputStream = New java.io.FileInputStream(strExample)
@@ -860,6 +860,7 @@ ErrExit:
 			File.Delete(strExample)
 		End If
 		
+		DecompressFile = True
 		Exit Function
 		
 Err0: 

@@ -39,6 +39,7 @@ Public Class frmQuestion
     End Sub
 
     Private Sub btnNext_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnNext.Click
+        btnNext.Enabled = False
         If GradeQuestion() Then Score += 1
         CloseQuestion()
         If QuestionNo + 1 >= CourceQuestionNum(BunruiNo) Then
@@ -48,6 +49,7 @@ Public Class frmQuestion
         End If
         QuestionNo += 1
         ActivateQuestion()
+        btnNext.Enabled = True
         ShowQuestion()
     End Sub
 

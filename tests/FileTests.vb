@@ -53,7 +53,9 @@ Public Class FileTests
 
     <Fact>
     Public Sub DecompressFileWritesTheEntriesButNoneThatPointsOutside()
-        Dim package As String = Path.Combine(Work, "package.pptx")
+        Dim folder As String = Path.Combine(Work, "Packages")
+        Directory.CreateDirectory(folder)
+        Dim package As String = Path.Combine(folder, "Package.pptx")
         Using zip As ZipArchive = ZipFile.Open(package, ZipArchiveMode.Create)
             Using w As New StreamWriter(zip.CreateEntry("ppt/slides/slide1.xml").Open())
                 w.Write("<p:sld/>")
@@ -61,9 +63,18 @@ Public Class FileTests
             zip.CreateEntry("../outside.xml").Open().Close()
         End Using
         Dim target As String = Path.Combine(Work, "out")
-        DecompressFile(package, target)
+        Assert.True(DecompressFile(package, target))
         Assert.Equal("<p:sld/>", File.ReadAllText(Path.Combine(target, "ppt", "slides", "slide1.xml")))
         Assert.False(File.Exists(Path.Combine(Work, "outside.xml")))
+        ' A .docx is unpacked through a .zip copy beside it, which is deleted again; the document stays.
+        Dim document As String = Path.Combine(folder, "Report.DOCX")
+        Using zip As ZipArchive = ZipFile.Open(document, ZipArchiveMode.Create)
+            zip.CreateEntry("word/document.xml").Open().Close()
+        End Using
+        Assert.True(DecompressFile(document, Path.Combine(Work, "doc")))
+        Assert.True(File.Exists(Path.Combine(Work, "doc", "word", "document.xml")))
+        Assert.False(File.Exists(Path.Combine(folder, "Report.zip")))
+        Assert.True(File.Exists(document))
     End Sub
 
     <Fact>
