@@ -19,7 +19,8 @@ Module Answer1
         QuestionIndex = QuestionIndex + 1 ' Due to Array Subscript Start from 0
 
         ' QuestionIndex is passed ByVal, so the increment above changes only the local copy. Index
-        ' 0 selects Case 1.
+        ' 0 selects Case 1. Each check leaves its result in Q1, which is returned after the Select.
+        Q1 = False
         Select Case QuestionIndex
             Case 1
                 'Question 1 Sample
@@ -142,10 +143,10 @@ Module Answer1
                 'Question 40 Check Answer
                 CheckQ1 = CheckQ140()
 
-            ' An index outside 1 to 40 assigns nothing, so CheckQ1 returns the Boolean default,
-            ' False.
+            ' An index outside 1 to 40 runs no check, so Q1 stays False.
             Case Else
         End Select
+        CheckQ1 = Q1
     End Function
 
 
@@ -215,7 +216,7 @@ Module Answer1
 
         'Close the file and end the operation
 
-        MyApp.ActivePresentation.Slides(1).Delete()
+        MyApp.ActivePresentation.Close()
         Exit Function
     End Function
 

@@ -13,92 +13,95 @@ Module Answer2
     '     QuestinIndex : 設問番号(0～）
     ' ------------------------------------------------------------
     Public Function CheckQ2(ByVal QuestionIndex As Short) As Boolean
-        ' Callers pass a 0-based index, and adding 1 maps 0 to 39 onto Cases 1 to 40. Any other
-        ' index matches no Case, and the function returns False, the Boolean default.
+        ' Callers pass a 0-based index, and adding 1 maps 0 to 39 onto Cases 1 to 40. Each check
+        ' leaves its result in Q1, which is returned. Any other index matches no Case, and False
+        ' is returned.
         QuestionIndex = QuestionIndex + 1
 
+        Q1 = False
         Select Case QuestionIndex
             Case 1
-                Return CheckQ201()
+                CheckQ201()
             Case 2
-                Return CheckQ202()
+                CheckQ202()
             Case 3
-                Return CheckQ203()
+                CheckQ203()
             Case 4
-                Return CheckQ204()
+                CheckQ204()
             Case 5
-                Return CheckQ205()
+                CheckQ205()
             Case 6
-                Return CheckQ206()
+                CheckQ206()
             Case 7
-                Return CheckQ207()
+                CheckQ207()
             Case 8
-                Return CheckQ208()
+                CheckQ208()
             Case 9
-                Return CheckQ209()
+                CheckQ209()
             Case 10
-                Return CheckQ210()
+                CheckQ210()
             Case 11
-                Return CheckQ211()
+                CheckQ211()
             Case 12
-                Return CheckQ212()
+                CheckQ212()
             Case 13
-                Return CheckQ213()
+                CheckQ213()
             Case 14
-                Return CheckQ214()
+                CheckQ214()
             Case 15
-                Return CheckQ215()
+                CheckQ215()
             Case 16
-                Return CheckQ216()
+                CheckQ216()
             Case 17
-                Return CheckQ217()
+                CheckQ217()
             Case 18
-                Return CheckQ218()
+                CheckQ218()
             Case 19
-                Return CheckQ219()
+                CheckQ219()
             Case 20
-                Return CheckQ220()
+                CheckQ220()
             Case 21
-                Return CheckQ221()
+                CheckQ221()
             Case 22
-                Return CheckQ222()
+                CheckQ222()
             Case 23
-                Return CheckQ223()
+                CheckQ223()
             Case 24
-                Return CheckQ224()
+                CheckQ224()
             Case 25
-                Return CheckQ225()
+                CheckQ225()
             Case 26
-                Return CheckQ226()
+                CheckQ226()
             Case 27
-                Return CheckQ227()
+                CheckQ227()
             Case 28
-                Return CheckQ228()
+                CheckQ228()
             Case 29
-                Return CheckQ229()
+                CheckQ229()
             Case 30
-                Return CheckQ230()
+                CheckQ230()
             Case 31
-                Return CheckQ231()
+                CheckQ231()
             Case 32
-                Return CheckQ232()
+                CheckQ232()
             Case 33
-                Return CheckQ233()
+                CheckQ233()
             Case 34
-                Return CheckQ234()
+                CheckQ234()
             Case 35
-                Return CheckQ235()
+                CheckQ235()
             Case 36
-                Return CheckQ236()
+                CheckQ236()
             Case 37
-                Return CheckQ237()
+                CheckQ237()
             Case 38
-                Return CheckQ238()
+                CheckQ238()
             Case 39
-                Return CheckQ239()
+                CheckQ239()
             Case 40
-                Return CheckQ240()
+                CheckQ240()
         End Select
+        Return Q1
     End Function
 
     ' ----------------------------------------------------------------
@@ -469,6 +472,7 @@ Module Answer2
 
             ' 2段目：ノーマル表示モード
             If MyApp.Presentations(1).Windows(idxNormal).ViewType <> PpViewType.ppViewNormal Then
+                Q1 = False
             End If
             ' 3段目：スライド一覧表示モード
             If MyApp.Presentations(1).Windows(idxOutline).ViewType <> PpViewType.ppViewSlideSorter Then

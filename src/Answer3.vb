@@ -8,6 +8,7 @@ Module Answer3
     ''' </summary>
     Public Function CheckQ3(ByVal QuestionIndex As Short) As Boolean
         QuestionIndex = QuestionIndex + 1
+        Q1 = False
         Select Case QuestionIndex
             Case 1
                 CheckQ3 = CheckQ301()
@@ -90,6 +91,7 @@ Module Answer3
             Case 40
                 CheckQ3 = CheckQ340()
         End Select
+        CheckQ3 = Q1
 
     End Function
 

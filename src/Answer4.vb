@@ -6,6 +6,7 @@ Module Answer4
         ' QuestionIndex arrives zero-based, so 0 selects CheckQ401. Values outside 0 to 39 match
         ' no Case, and the function returns False.
         QuestionIndex = QuestionIndex + 1
+        Q1 = False
         Select Case QuestionIndex
             Case 1
                 CheckQ4 = CheckQ401
@@ -88,6 +89,7 @@ Module Answer4
             Case 40
                 CheckQ4 = CheckQ440
         End Select
+        CheckQ4 = Q1
     End Function
 
     Private Function CheckQ401() As Boolean

@@ -1,10 +1,11 @@
 Module Answer5
     ''' <summary>
-    ''' Maps a zero-based task index to CheckQ501..CheckQ540. An index outside 0..39 after the +1
-    ''' matches no Case and leaves the Boolean default, False.
+    ''' Maps a zero-based task index to CheckQ501..CheckQ540 and returns the result the check leaves
+    ''' in Q1. An index outside 0..39 after the +1 matches no Case and returns False.
     ''' </summary>
     Public Function CheckQ5(ByVal QuestionIndex As Short) As Boolean
         QuestionIndex = QuestionIndex + 1
+        Q1 = False
         Select Case QuestionIndex
             Case 1
                 CheckQ5 = CheckQ501()
@@ -87,6 +88,7 @@ Module Answer5
             Case 40
                 CheckQ5 = CheckQ540()
         End Select
+        CheckQ5 = Q1
     End Function
 
     Private Function CheckQ501() As Boolean

@@ -282,9 +282,11 @@ ExitFunction:
         ' Recorded before opening, so a later ActivateQuestion or CloseQuestion closes and deletes
         ' this file even if opening fails.
         PreviousFileName = QuestionFileName
-        ' "NEW" is a marker for a blank presentation rather than a file name.
+        ' "NEW" is a marker for a blank presentation rather than a file name; the blank one is
+        ' then known by the name PowerPoint gives it.
         If QuestionFileName = "NEW" Then
-            MyApp.Presentations.Add(MsoTriState.msoTrue)
+            QuestionFileName = MyApp.Presentations.Add(MsoTriState.msoTrue).Name
+            PreviousFileName = QuestionFileName
         ElseIf QuestionFileName <> "" Then
             If FileExist(tmpStr & QuestionFileName) Then
                 ' A copy is opened from the Documents folder, so the source in SourceDir is never
@@ -479,9 +481,10 @@ ExitFunction:
             Kill(OfficeUIFile)
         End If
 
-        ' -1 marks a value that is missing or not numeric. Each original value is kept in a module
-        ' field for RestoreAllOptions, so this sub must run only once before a restore; a second
-        ' run would save the exam values as the originals.
+        ' -1 marks a value that is missing or not numeric; RestoreAllOptions deletes such a value
+        ' again. Each original value is kept in a module field for RestoreAllOptions, so this sub
+        ' must run only once before a restore; a second run would save the exam values as the
+        ' originals.
         PowerPointSpellingOptions = -1
         If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "PowerPointSpellingOptions", AccountName) Then
             If IsNumeric(AccountName) Then PowerPointSpellingOptions = CInt(AccountName)
@@ -565,21 +568,27 @@ ExitFunction:
         If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "PowerPointSpellingOptions", AccountName) Then
             If IsNumeric(AccountName) Then SpelOptions = CInt(AccountName)
         End If
-        If PowerPointSpellingOptions <> SpelOptions Then
+        If PowerPointSpellingOptions = -1 Then
+            RegOpenDeleteValue(HKEY_CURRENT_USER, RegProofingTools, "PowerPointSpellingOptions")
+        ElseIf PowerPointSpellingOptions <> SpelOptions Then
             RegOpenSetValue(HKEY_CURRENT_USER, RegProofingTools, "PowerPointSpellingOptions", REG_DWORD, PowerPointSpellingOptions)
         End If
         UpperOptions = -1
         If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreUpperCase", AccountName) Then
             If IsNumeric(AccountName) Then UpperOptions = CInt(AccountName)
         End If
-        If IgnoreUpperCase <> UpperOptions Then
+        If IgnoreUpperCase = -1 Then
+            RegOpenDeleteValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreUpperCase")
+        ElseIf IgnoreUpperCase <> UpperOptions Then
             RegOpenSetValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreUpperCase", REG_DWORD, IgnoreUpperCase)
         End If
         InternetOptions = -1
         If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreInternetFileAddresses", AccountName) Then
             If IsNumeric(AccountName) Then InternetOptions = CInt(AccountName)
         End If
-        If IgnoreInternetFileAddresses <> InternetOptions Then
+        If IgnoreInternetFileAddresses = -1 Then
+            RegOpenDeleteValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreInternetFileAddresses")
+        ElseIf IgnoreInternetFileAddresses <> InternetOptions Then
             RegOpenSetValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreInternetFileAddresses", REG_DWORD, IgnoreInternetFileAddresses)
         End If
         ' A proofing value that differed forces PowerPoint to quit, with a 3-second wait before
@@ -590,18 +599,22 @@ ExitFunction:
         End If
 
         FormatOptions = -1
-        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegToolbars, "DefaultFormat", AccountName) Then
+        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "DefaultFormat", AccountName) Then
             If IsNumeric(AccountName) Then FormatOptions = CInt(AccountName)
         End If
 
-        If DefaultFormat <> FormatOptions Then
+        If DefaultFormat = -1 Then
+            RegOpenDeleteValue(HKEY_CURRENT_USER, RegOptions, "DefaultFormat")
+        ElseIf DefaultFormat <> FormatOptions Then
             RegOpenSetValue(HKEY_CURRENT_USER, RegOptions, "DefaultFormat", REG_DWORD, DefaultFormat)
         End If
         RecoveryOptions = -1
         If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "SaveAutoRecoveryInfo", AccountName) Then
             If IsNumeric(AccountName) Then RecoveryOptions = CInt(AccountName)
         End If
-        If SaveAutoRecoveryInfo <> RecoveryOptions Then
+        If SaveAutoRecoveryInfo = -1 Then
+            RegOpenDeleteValue(HKEY_CURRENT_USER, RegOptions, "SaveAutoRecoveryInfo")
+        ElseIf SaveAutoRecoveryInfo <> RecoveryOptions Then
             RegOpenSetValue(HKEY_CURRENT_USER, RegOptions, "SaveAutoRecoveryInfo", REG_DWORD, SaveAutoRecoveryInfo)
         End If
         Dim ResAutoMinute As Integer
@@ -609,14 +622,18 @@ ExitFunction:
         If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "FrequencyToSaveAutoRecoveryInfo", AccountName) Then
             If IsNumeric(AccountName) Then ResAutoMinute = CInt(AccountName)
         End If
-        If FrequencyToSaveAutoRecoveryInfo <> ResAutoMinute Then
+        If FrequencyToSaveAutoRecoveryInfo = -1 Then
+            RegOpenDeleteValue(HKEY_CURRENT_USER, RegOptions, "FrequencyToSaveAutoRecoveryInfo")
+        ElseIf FrequencyToSaveAutoRecoveryInfo <> ResAutoMinute Then
             RegOpenSetValue(HKEY_CURRENT_USER, RegOptions, "FrequencyToSaveAutoRecoveryInfo", REG_DWORD, FrequencyToSaveAutoRecoveryInfo)
         End If
         ToolbarsOptions = -1
         If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegToolbars, "QuickAccessToolbarStyle", AccountName) Then
             If IsNumeric(AccountName) Then ToolbarsOptions = CInt(AccountName)
         End If
-        If QuickAccessToolbarStyle <> ToolbarsOptions Then
+        If QuickAccessToolbarStyle = -1 Then
+            RegOpenDeleteValue(HKEY_CURRENT_USER, RegToolbars, "QuickAccessToolbarStyle")
+        ElseIf QuickAccessToolbarStyle <> ToolbarsOptions Then
             RegOpenSetValue(HKEY_CURRENT_USER, RegToolbars, "QuickAccessToolbarStyle", REG_DWORD, QuickAccessToolbarStyle)
         End If
     End Sub

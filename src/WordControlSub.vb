@@ -24,10 +24,10 @@ Module WordControlSub
         On Error Resume Next
         Dim StartedApp As Boolean
         StartedApp = CheckAppWord()
-        ' GetObject runs only when a Word window was found. Otherwise MyAppWord keeps its
-        ' previous value and False is returned.
+        ' GetObject runs only when a Word window was found. Otherwise, or when GetObject fails,
+        ' MyAppWord keeps its previous value and False is returned.
         If StartedApp Then MyAppWord = GetObject(, "Word.Application")
-        GetMyApplicationWord = StartedApp
+        GetMyApplicationWord = StartedApp And Err.Number = 0
     End Function
     '强行关闭Word
     Public Sub ForceQuitAppWord()
@@ -92,9 +92,8 @@ Module WordControlSub
     Public Sub ObjectCheckWord()
         On Error Resume Next
         '错误处理可以将一个已不是对象的变量设定为Nothing。
-        If IsDBNull(MyAppWord.Application) Or (MyAppWord.Application Is Nothing) Then SetMyApplicationWord()
+        If IsDBNull(MyAppWord.Application) Or (MyAppWord.Application Is Nothing) Then MyAppWord = Nothing
         If Err.Number Then Err.Clear()
-        QuitAppWord()
     End Sub
     '输出CommandBars内容
     Public Sub WordOutputCommandBars()

@@ -178,6 +178,22 @@ QueryValueExError:
 		RegOpenSetValue = lrc2
 	End Function
 	
+	Public Function RegOpenDeleteValue(ByVal KEY As Integer, ByVal szSubKeyName As String, ByVal szValueName As String) As Integer
+		Dim lrc As Integer
+		Dim lhKey As Integer
+		Dim lrc2 As Integer
+		
+		On Error Resume Next
+		lrc = RegOpenKeyEx(KEY, szSubKeyName, 0, KEY_SET_VALUE, lhKey)
+		If 0 = lrc Then
+			lrc2 = RegDeleteValue(lhKey, szValueName)
+			lrc = RegCloseKey(lhKey)
+		Else
+			lrc2 = 3
+		End If
+		RegOpenDeleteValue = lrc2
+	End Function
+	
 	Public Function GetScreenDot(ByRef HV As Object) As Object
 		On Error Resume Next
 		
@@ -196,9 +212,10 @@ QueryValueExError:
 		
 		nTime = VB.Timer()
 		For l = 1 To 100000000
-			' DoEvents keeps the form responsive while waiting. The loop also stops after
-			' 100000000 passes.
+			' DoEvents keeps the form responsive while waiting. Past midnight nTime moves back one
+			' day, as in Pause. The loop also stops after 100000000 passes.
 			Application.DoEvents()
+			If VB.Timer() < nTime Then nTime = nTime - 86400
 			If VB.Timer() - nTime > nSecond Then Exit For
 		Next l
 	End Sub
@@ -738,9 +755,9 @@ ExitCode:
 		
 		Do
 			strValue = reader.ReadLine()
-			' ReadLine returns Nothing at the end of the file, and in VB "" equals vbNullString.
-			' So an empty line also ends the search. The keyword match is case-sensitive.
-			If strValue = vbNullString Then
+			' ReadLine returns Nothing at the end of the file, which ends the search; an empty line
+			' does not. The keyword match is case-sensitive.
+			If strValue Is Nothing Then
 				strRet = ""
 				Exit Do
 			Else
@@ -767,7 +784,7 @@ ErrExit:
 		
 		Do
 			strValue = reader.ReadLine()
-			If strValue = vbNullString Then
+			If strValue Is Nothing Then
 				strLine = ""
 				Exit Do
 			Else

@@ -32,18 +32,17 @@ Module basStart
     End Function
 
     ''' <summary>
-    ''' Grades the open task, as 次へ does before it closes the task. The exam's CheckQn leaves the
-    ''' result in Q1, which is returned.
+    ''' Grades the open task, as 次へ does before it closes the task, with the exam's CheckQn.
     ''' </summary>
     Public Function GradeQuestion() As Boolean
         EveCheckQuestion()
         Select Case BunruiNo
-            Case 0 : CheckQ1(QuestionNo)
-            Case 1 : CheckQ2(QuestionNo)
-            Case 2 : CheckQ3(QuestionNo)
-            Case 3 : CheckQ4(QuestionNo)
-            Case 4 : CheckQ5(QuestionNo)
+            Case 0 : Return CheckQ1(QuestionNo)
+            Case 1 : Return CheckQ2(QuestionNo)
+            Case 2 : Return CheckQ3(QuestionNo)
+            Case 3 : Return CheckQ4(QuestionNo)
+            Case 4 : Return CheckQ5(QuestionNo)
         End Select
-        Return Q1
+        Return False
     End Function
 End Module

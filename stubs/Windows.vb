@@ -66,6 +66,14 @@ Public Module Win32
         Return 0
     End Function
 
+    Public Function RegDeleteValue(ByVal hKey As Integer, ByVal lpValueName As String) As Integer
+        Dim key As RegistryKey = RootKey(hKey)
+        If key Is Nothing Then Return 6
+        If key.GetValue(lpValueName) Is Nothing Then Return 2
+        key.DeleteValue(lpValueName)
+        Return 0
+    End Function
+
     ' Reads a value as Windows does: its type, its size in bytes (a string's with its closing
     ' null), and the data when the caller's buffer is large enough (234 when it is not).
     Private Function QueryValue(ByVal hKey As Integer, ByVal lpValueName As String, ByRef lpType As Integer, ByRef data As Object, ByRef lpcbData As Integer) As Integer

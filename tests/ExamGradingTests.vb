@@ -51,6 +51,9 @@ Public Class Exam1GradingTests
         OpenTask(1, 1)
         SetPart("/ppt/charts/chart1.xml", "<c:chartSpace><c:chart><c:title><c:spPr><a:solidFill/></c:spPr></c:title></c:chart></c:chartSpace>")
         Assert.False(GradeQuestion())
+        ' The check closes the temporary copy it saved, so the task is opened again.
+        CloseQuestion()
+        OpenTask(1, 1)
         SetPart("/ppt/charts/chart1.xml", "<c:chartSpace><c:chart><c:title><c:spPr><a:gradFill><a:lin ang=""5400000"" scaled=""1""/></a:gradFill></c:spPr></c:title></c:chart></c:chartSpace>")
         Assert.True(GradeQuestion())
         CloseQuestion()

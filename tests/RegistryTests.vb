@@ -104,5 +104,12 @@ Public Class RegistryTests
         Assert.Equal("<mso:customUI/>", IO.File.ReadAllText(OfficeUIFile))
         Assert.False(IO.File.Exists(BakOfficeUIFile))
         IO.File.Delete(OfficeUIFile)
+
+        ' A value the user did not have is removed again, not left behind.
+        Registry.CurrentUser.OpenSubKey(RegToolbars, True).DeleteValue("QuickAccessToolbarStyle")
+        ResetAllOptions()
+        Assert.Equal(0, ReadOption(RegToolbars, "QuickAccessToolbarStyle"))
+        RestoreAllOptions()
+        Assert.Null(ReadOption(RegToolbars, "QuickAccessToolbarStyle"))
     End Sub
 End Class

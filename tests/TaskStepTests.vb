@@ -50,6 +50,14 @@ Public Class TaskStepTests
     End Sub
 
     <Fact>
+    Public Sub ObjectCheckWordKeepsAWordThatStillAnswers()
+        MyAppWord = New Microsoft.Office.Interop.Word.ApplicationClass
+        ObjectCheckWord()
+        Assert.NotNull(MyAppWord)
+        MyAppWord = Nothing
+    End Sub
+
+    <Fact>
     Public Sub After176To179PutTheExamOptionsBackAndQuitPowerPoint()
         Dim tasks As New Dictionary(Of Integer(), String()) From {
             {{2, 10}, {RegProofingTools, "IgnoreUpperCase", "0"}},
