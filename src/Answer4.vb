@@ -214,9 +214,9 @@ Module Answer4
         ' One entry per column: 5 columns, with 7 distinct rows in the first four and 4 in the
         ' last.
         Dim ColumnExpectedOrder() As Integer = {7, 7, 7, 7, 4}
-        For RowsCount = CShort(1) To CShort(MyApp.ActivePresentation.Slides(3).Shapes(2).Table.Rows.Count)
+        For RowsCount = 1 To MyApp.ActivePresentation.Slides(3).Shapes(2).Table.Rows.Count
             j = 1
-            For ColumnsCount = CShort(2) To CShort(MyApp.ActivePresentation.Slides(3).Shapes(2).Table.Rows(RowsCount).Cells.Count)
+            For ColumnsCount = 2 To MyApp.ActivePresentation.Slides(3).Shapes(2).Table.Rows(RowsCount).Cells.Count
                 ' Merged cells share the Left of their first cell. So j counts the visually
                 ' distinct columns in a row; a fully merged row gives 1.
                 If MyApp.ActivePresentation.Slides(3).Shapes(2).Table.Rows(RowsCount).Cells(ColumnsCount).Shape.Left > MyApp.ActivePresentation.Slides(3).Shapes(2).Table.Rows(RowsCount).Cells(ColumnsCount - 1).Shape.Left Then
@@ -227,9 +227,9 @@ Module Answer4
             If j <> RowExpectedOrder(RowsCount - 1) Then Q1 = False
         Next
 
-        For ColumnsCount = CShort(1) To CShort(MyApp.ActivePresentation.Slides(3).Shapes(2).Table.Columns.Count)
+        For ColumnsCount = 1 To MyApp.ActivePresentation.Slides(3).Shapes(2).Table.Columns.Count
             j = 1
-            For RowsCount = CShort(2) To CShort(MyApp.ActivePresentation.Slides(3).Shapes(2).Table.Columns(ColumnsCount).Cells.Count)
+            For RowsCount = 2 To MyApp.ActivePresentation.Slides(3).Shapes(2).Table.Columns(ColumnsCount).Cells.Count
                 If MyApp.ActivePresentation.Slides(3).Shapes(2).Table.Columns(ColumnsCount).Cells(RowsCount).Shape.Top > MyApp.ActivePresentation.Slides(3).Shapes(2).Table.Columns(ColumnsCount).Cells(RowsCount - 1).Shape.Top Then
                     j = j + 1
                 End If
@@ -378,7 +378,7 @@ Module Answer4
         End If
         ' Only slides 1 to 4 are checked. Each must advance automatically after at least 2.5
         ' seconds.
-        For i As Short = CShort(1) To CShort(4)
+        For i As Short = 1 To 4
             If MyApp.ActivePresentation.Slides(i).SlideShowTransition.AdvanceOnTime <> MsoTriState.msoTrue Then
                 Q1 = False
             End If
@@ -409,7 +409,7 @@ Module Answer4
             Q1 = False
         End If
         ' With a single slide this loop does not run, and only slide 1 is judged.
-        For i = CShort(2) To CShort(MyApp.ActivePresentation.Slides.Count)
+        For i = 2 To MyApp.ActivePresentation.Slides.Count
             If MyApp.ActivePresentation.Slides(i).SlideShowTransition.AdvanceTime < 0.5 Then
                 Q1 = False
             End If
@@ -519,7 +519,7 @@ Module Answer4
 
         Dim i As Integer
         ' Every slide after the first must have no transition.
-        For i = CInt(2) To MyApp.ActivePresentation.Slides.Count
+        For i = 2 To MyApp.ActivePresentation.Slides.Count
             If MyApp.ActivePresentation.Slides(i).SlideShowTransition.EntryEffect <> Microsoft.Office.Interop.PowerPoint.PpEntryEffect.ppEffectNone Then Q1 = False
         Next
     End Function
@@ -562,7 +562,7 @@ Module Answer4
         Q1 = True
         Dim i As Short
         ' Each slide from 2 onward is checked. Slide 1 is exempt.
-        For i = CShort(2) To CShort(MyApp.ActivePresentation.Slides.Count)
+        For i = 2 To MyApp.ActivePresentation.Slides.Count
             If MyApp.ActivePresentation.Slides(i).Shapes(1).PictureFormat.ColorType <> MsoPictureColorType.msoPictureGrayscale Then
                 Q1 = False
             End If
@@ -857,7 +857,7 @@ Module Answer4
         On Error Resume Next
         Q1 = True
         Dim i As Short
-        For i = CShort(1) To CShort(MyApp.ActivePresentation.Slides.Count)
+        For i = 1 To MyApp.ActivePresentation.Slides.Count
             ' Every slide needs a non-zero advance time, and a presentation with no slides passes.
             If MyApp.ActivePresentation.Slides(i).SlideShowTransition.AdvanceTime = 0 Then Q1 = False
 
@@ -955,23 +955,23 @@ Module Answer4
             ' Restoring the application window changes its state before the windows are compared.
             ' Both windows must then share Top and Height, that is, sit side by side.
             MyApp.WindowState = Microsoft.Office.Interop.PowerPoint.PpWindowState.ppWindowNormal
-            If MyApp.ActivePresentation.Windows.Item(CShort(1)).Top <> MyApp.ActivePresentation.Windows.Item(CShort(2)).Top Then
+            If MyApp.ActivePresentation.Windows.Item(1).Top <> MyApp.ActivePresentation.Windows.Item(2).Top Then
                 Q1 = False
             End If
-            If MyApp.ActivePresentation.Windows.Item(CShort(1)).Height <> MyApp.ActivePresentation.Windows.Item(CShort(2)).Height Then
+            If MyApp.ActivePresentation.Windows.Item(1).Height <> MyApp.ActivePresentation.Windows.Item(2).Height Then
                 Q1 = False
             End If
             Dim LeftIndex, RightIndex As Short
-            LeftIndex = CShort(1)
-            RightIndex = CShort(2)
+            LeftIndex = 1
+            RightIndex = 2
             ' The window with the larger Left is treated as the right one. When both Left values
             ' are equal, window 1 counts as left.
-            If MyApp.Presentations.Item(CShort(1)).Windows.Item(1).Left > MyApp.Presentations.Item(CShort(1)).Windows.Item(2).Left Then
-                LeftIndex = CShort(2)
-                RightIndex = CShort(1)
+            If MyApp.Presentations.Item(1).Windows.Item(1).Left > MyApp.Presentations.Item(1).Windows.Item(2).Left Then
+                LeftIndex = 2
+                RightIndex = 1
             End If
-            If MyApp.Presentations.Item(CShort(1)).Windows.Item(RightIndex).BlackAndWhite <> MsoTriState.msoTrue Then Q1 = False
-            If MyApp.Presentations.Item(CShort(1)).Windows.Item(LeftIndex).BlackAndWhite <> MsoTriState.msoFalse Then Q1 = False
+            If MyApp.Presentations.Item(1).Windows.Item(RightIndex).BlackAndWhite <> MsoTriState.msoTrue Then Q1 = False
+            If MyApp.Presentations.Item(1).Windows.Item(LeftIndex).BlackAndWhite <> MsoTriState.msoFalse Then Q1 = False
             ' The windows are minimized again once the comparison is done, so the check leaves
             ' them as it found them.
             WindowsMinimize()

@@ -356,16 +356,16 @@ Module Answer5
                     Q1 = False
                 End If
 
-                If CStr(MyApp.ActivePresentation.Slides.Item(4).Shapes.Item(2).TextFrame.TextRange.Text) <> CStr(MyApp.ActivePresentation.Slides.Item(3).Shapes.Item(2).TextFrame.TextRange.Text) Then
+                If MyApp.ActivePresentation.Slides.Item(4).Shapes.Item(2).TextFrame.TextRange.Text <> MyApp.ActivePresentation.Slides.Item(3).Shapes.Item(2).TextFrame.TextRange.Text Then
                     Q1 = False
                 End If
 
-                If CStr(MyApp.ActivePresentation.Slides.Item(4).Shapes.Item(3).AlternativeText) <> CStr(MyApp.ActivePresentation.Slides.Item(3).Shapes.Item(3).AlternativeText) Then
+                If MyApp.ActivePresentation.Slides.Item(4).Shapes.Item(3).AlternativeText <> MyApp.ActivePresentation.Slides.Item(3).Shapes.Item(3).AlternativeText Then
                     Q1 = False
                 End If
 
 
-                If CStr(MyApp.ActivePresentation.Slides.Item(4).Shapes.Item(4).AlternativeText) <> CStr(MyApp.ActivePresentation.Slides.Item(3).Shapes.Item(4).AlternativeText) Then
+                If MyApp.ActivePresentation.Slides.Item(4).Shapes.Item(4).AlternativeText <> MyApp.ActivePresentation.Slides.Item(3).Shapes.Item(4).AlternativeText Then
                     Q1 = False
                 End If
 

@@ -101,7 +101,7 @@ Module basMessage
     Public Function MsgBoxYesNo(ByVal mstr As String) As MsgBoxResult
         ' Yes/No buttons with the information icon. The caption is the application title, so all
         ' prompts carry the same title.
-        Return MsgBox(mstr, CType(MsgBoxStyle.YesNo Or MsgBoxStyle.Information, MsgBoxStyle), My.Application.Info.Title)
+        Return MsgBox(mstr, MsgBoxStyle.YesNo Or MsgBoxStyle.Information, My.Application.Info.Title)
     End Function
 
     Public Function MsgBoxNoticeByID(ByVal mid As Integer) As MsgBoxResult
@@ -109,14 +109,14 @@ Module basMessage
     End Function
 
     Public Function MsgBoxNotice(ByVal mstr As String) As MsgBoxResult
-        Return MsgBox(mstr, CType(MsgBoxStyle.OkOnly, MsgBoxStyle), My.Application.Info.Title)
+        Return MsgBox(mstr, MsgBoxStyle.OkOnly, My.Application.Info.Title)
     End Function
 
     ''' <summary>
     ''' No title argument is passed, so the caption differs from the notice and yes/no boxes.
     ''' </summary>
     Public Function MsgBoxError(ByVal mstr As String) As MsgBoxResult
-        Return MsgBox(mstr, CType(MsgBoxStyle.Critical, MsgBoxStyle))
+        Return MsgBox(mstr, MsgBoxStyle.Critical)
     End Function
 
     Public Function MsgBoxErrorByID(ByVal mid As Integer) As MsgBoxResult
