@@ -1027,7 +1027,7 @@ Module Answer1
         'Check the File Name and path
         ' datafile path is the Documents folder (folder id 5)
         Dim TrialFilePath As String
-        TrialFilePath = GetFolderPath(5) & "\コアラクイズ.ppsx"
+        TrialFilePath = GetFolderPath(FolderType.Document) & "\コアラクイズ.ppsx"
 
         If FileExist(TrialFilePath) <> True Then Q1 = False
         ' ToLower only affects the Latin letters, so an extension typed as ".PPSX" still matches.
@@ -1143,7 +1143,7 @@ Module Answer1
         Dim WindowsExplorerClass As String
         Dim wdTrialHwnd As Integer
 
-        TrialFileName = GetFolderPath(5) & "\PC生活宣伝\"
+        TrialFileName = GetFolderPath(FolderType.Document) & "\PC生活宣伝\"
 
         If FileExist(TrialFileName & "p01-34.pptx") <> True Then Q1 = False
         If FileExist(TrialFileName & "PresentationPackage\button.jpg") <> True Then Q1 = False
@@ -1327,7 +1327,7 @@ Module Answer1
         Q1 = True
 
         Dim TrialFileName As String
-        TrialFileName = GetFolderPath(5) & "\p01-38.pptx"
+        TrialFileName = GetFolderPath(FolderType.Document) & "\p01-38.pptx"
 
         If FileExist(TrialFileName) <> True Then Q1 = False
         If MyApp.ActivePresentation.Name.ToLower <> "p01-38.pptx" Then Q1 = False

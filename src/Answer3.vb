@@ -450,9 +450,9 @@ Module Answer3
         Dim Res As Object, nStyle As Integer
         Res = ""
         nStyle = -1
-        ' &H80000001 is HKEY_CURRENT_USER. nStyle stays -1 when the value is missing or not
+        ' nStyle stays -1 when the value is missing or not
         ' numeric, and -1 fails.
-        If RegOpenQueryValue(&H80000001, RegToolbars, "QuickAccessToolbarStyle", Res) = 0 Then
+        If RegOpenQueryValue(HKEY_CURRENT_USER, RegToolbars, "QuickAccessToolbarStyle", Res) = 0 Then
             If IsNumeric(Res) Then nStyle = CInt(Res)
         End If
         If nStyle <> 1 Then
@@ -559,7 +559,7 @@ Module Answer3
         On Error Resume Next
         basCommon.Q1 = True
         Dim str As String
-        str = basFunction.GetFolderPath(5) & "\第15期営業報告書.pdf"
+        str = basFunction.GetFolderPath(FolderType.Document) & "\第15期営業報告書.pdf"
         If basFunction.FileExist(str) <> True Then
             basCommon.Q1 = False
         End If
@@ -684,7 +684,7 @@ Module Answer3
         Dim fileSize1 As Double = 3905024
         Dim fileSize2 As Double = 5481940
 
-        pptFileName = basFunction.GetFolderPath(5) & "\日経電気新製品発表会.pptx"
+        pptFileName = basFunction.GetFolderPath(FolderType.Document) & "\日経電気新製品発表会.pptx"
         If basFunction.FileExist(pptFileName) <> True Then
             basCommon.Q1 = False
         End If
@@ -740,11 +740,11 @@ Module Answer3
         nValue = -1
         ' Both values live under the same key. Each one stays -1 unless its own read returns 0 and
         ' a numeric value.
-        If RegOpenQueryValue(&H80000001, RegOptions, "SaveAutoRecoveryInfo", Res) = 0 Then
+        If RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "SaveAutoRecoveryInfo", Res) = 0 Then
             If IsNumeric(Res) Then nKey = CInt(Res)
         End If
         'Save AutoRecoveryInfo in every X minutes..
-        If RegOpenQueryValue(&H80000001, RegOptions, "FrequencyToSaveAutoRecoveryInfo", Res) = 0 Then
+        If RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "FrequencyToSaveAutoRecoveryInfo", Res) = 0 Then
             If IsNumeric(Res) Then nValue = CInt(Res)
         End If
 
@@ -835,7 +835,7 @@ Module Answer3
         basCommon.Q1 = True
 
         Dim str As String, str1 As String
-        str1 = basFunction.GetFolderPath(5) & "\南国の紹介\"
+        str1 = basFunction.GetFolderPath(FolderType.Document) & "\南国の紹介\"
         str = str1 & "p03-38.pptx"
         If basFunction.FileExist(str) <> True Then
             basCommon.Q1 = False

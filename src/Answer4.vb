@@ -717,7 +717,7 @@ Module Answer4
         On Error Resume Next
         Q1 = True
         Dim FilePath As String
-        FilePath = GetFolderPath(5) & "\オンライントレード入門.odp"
+        FilePath = GetFolderPath(FolderType.Document) & "\オンライントレード入門.odp"
 
         If FileExist(FilePath) = False Then
             Q1 = False
@@ -794,7 +794,7 @@ Module Answer4
         Dim FilePath, TempFileName As String
         Dim OldPresentationFileSize, NewPresentationFileSize As Double
         Dim DefaultPresentationFileSize, SavedPresentationFileSize, XMLPresentationFileSize As Double
-        FilePath = GetFolderPath(5) & "\p04-30.pptx"
+        FilePath = GetFolderPath(FolderType.Document) & "\p04-30.pptx"
         If FileExist(FilePath) = False Then
             Q1 = False
         End If
@@ -1005,7 +1005,7 @@ Module Answer4
         On Error Resume Next
         Q1 = True
         Dim FilePath As String
-        FilePath = GetFolderPath(5) & "\BP大学オープンキャンパス.xps"
+        FilePath = GetFolderPath(FolderType.Document) & "\BP大学オープンキャンパス.xps"
         If FileExist(FilePath) = False Then Q1 = False
     End Function
 

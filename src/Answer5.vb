@@ -823,8 +823,8 @@ Module Answer5
         On Error Resume Next
         Q1 = False
         Dim imsp As Object = ""
-        ' &H80000001 is HKEY_CURRENT_USER. A missing or non-numeric value leaves the task failed.
-        If 0 = RegOpenQueryValue(&H80000001, RegProofingTools, "PowerPointSpellingOptions", imsp) Then
+        ' A missing or non-numeric value leaves the task failed.
+        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "PowerPointSpellingOptions", imsp) Then
             If True = IsNumeric(imsp) Then
                 ' Only bit 2 of the value is tested. For example, 6 passes because 6 And 2 = 2,
                 ' and 4 fails.
@@ -1089,7 +1089,7 @@ Module Answer5
         On Error Resume Next
         Q1 = True
         Dim FileName As String = "堀川めぐり.pptx"
-        Dim MyPath As String = GetFolderPath(5) & "\" & FileName
+        Dim MyPath As String = GetFolderPath(FolderType.Document) & "\" & FileName
 
         If MyApp.ActivePresentation.Name.ToLower.IndexOf("p05") < 0 Then
             Q1 = False

@@ -173,10 +173,10 @@ ExitFunction:
         If MyApp.Presentations.Count > 0 Then
             MyApp.Presentations(PreviousFileName).Close()
         End If
-        If FileExist(GetFolderPath(5) & "\" & PreviousFileName) Then
-            Kill(GetFolderPath(5) & "\" & PreviousFileName)
-            SetAttr(GetFolderPath(5) & "\~$" & PreviousFileName, vbNormal)
-            Kill(GetFolderPath(5) & "\~$" & PreviousFileName)
+        If FileExist(GetFolderPath(FolderType.Document) & "\" & PreviousFileName) Then
+            Kill(GetFolderPath(FolderType.Document) & "\" & PreviousFileName)
+            SetAttr(GetFolderPath(FolderType.Document) & "\~$" & PreviousFileName, vbNormal)
+            Kill(GetFolderPath(FolderType.Document) & "\~$" & PreviousFileName)
         End If
         AtoSyori()
         DeleteXMLTempFile()
@@ -219,7 +219,7 @@ ExitFunction:
         Dim tmpDir() As String
         Dim tmpDirName As String
         ' Matches names such as "p01-intro.pptx" in My Documents.
-        tmpStr = GetFolderPath(5) & "\p0?-*.*"
+        tmpStr = GetFolderPath(FolderType.Document) & "\p0?-*.*"
         If FileExist(tmpStr) Then
             SetAttr(tmpStr, vbNormal)
             Kill(tmpStr)
@@ -230,7 +230,7 @@ ExitFunction:
         tmpDir = New String() {"PC生活宣伝", "南国の紹介"}
         Dim tmpDirStr As String
         For Each tmpDirName In tmpDir
-            tmpDirStr = GetFolderPath(5) & "\" & tmpDirName
+            tmpDirStr = GetFolderPath(FolderType.Document) & "\" & tmpDirName
             If FileExist(tmpDirStr) Then
                 SetAttr(tmpDirStr, vbNormal)
                 WaitSecond(1)
@@ -272,10 +272,10 @@ ExitFunction:
         If Len(PreviousFileName) > 0 And MyApp.Presentations.Count > 0 Then
             MyApp.Presentations(PreviousFileName).Close()
         End If
-        If FileExist(GetFolderPath(5) & "\" & PreviousFileName) Then
-            Kill(GetFolderPath(5) & "\" & PreviousFileName)
-            SetAttr(GetFolderPath(5) & "\~$" & PreviousFileName, vbNormal)
-            Kill(GetFolderPath(5) & "\~$" & PreviousFileName)
+        If FileExist(GetFolderPath(FolderType.Document) & "\" & PreviousFileName) Then
+            Kill(GetFolderPath(FolderType.Document) & "\" & PreviousFileName)
+            SetAttr(GetFolderPath(FolderType.Document) & "\~$" & PreviousFileName, vbNormal)
+            Kill(GetFolderPath(FolderType.Document) & "\~$" & PreviousFileName)
         End If
 
         QuestionFileName = ShikenInfo(BunruiNo, QuestionNo).QuestionFile
@@ -292,14 +292,14 @@ ExitFunction:
                 ' A copy is opened from the Documents folder, so the source in SourceDir is never
                 ' edited. SourceDir must end with a path separator because the names are joined
                 ' directly.
-                FileCopy(tmpStr & QuestionFileName, GetFolderPath(5) & "\" & QuestionFileName)
+                FileCopy(tmpStr & QuestionFileName, GetFolderPath(FolderType.Document) & "\" & QuestionFileName)
                 ' Clears attributes carried over from the source, such as read-only, so the copy
                 ' can be edited and later deleted.
-                SetAttr(GetFolderPath(5) & "\" & QuestionFileName, vbNormal)
+                SetAttr(GetFolderPath(FolderType.Document) & "\" & QuestionFileName, vbNormal)
             End If
 
             ' Opened read-write, not as untitled, and with a window.
-            MyApp.Presentations.Open(GetFolderPath(5) & "\" & QuestionFileName, MsoTriState.msoFalse, MsoTriState.msoFalse, MsoTriState.msoTrue)
+            MyApp.Presentations.Open(GetFolderPath(FolderType.Document) & "\" & QuestionFileName, MsoTriState.msoFalse, MsoTriState.msoFalse, MsoTriState.msoTrue)
         End If
         ' Clears any error raised while opening so it does not carry into the window handling
         ' below.
@@ -402,8 +402,8 @@ ExitFunction:
                     If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara5 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara5, SearchTitle & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara5)
                     If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara6 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara6, SearchTitle & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara6)
                 Case 108 'My Documents 配下
-                    ' Same as case 107, but under My Documents (CSIDL 5).
-                    SearchTitle = GetFolderPath(5) & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara1 & "\"
+                    ' Same as case 107, but under My Documents.
+                    SearchTitle = GetFolderPath(FolderType.Document) & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara1 & "\"
                     If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara1 <> "" Then
                         MkDir(SearchTitle)
                     End If
@@ -824,11 +824,11 @@ ExitFunction:
                         ReturnValue = GetWindowText(ReturnHandle, ctitle.Value, Len(ctitle.Value))
                         ' GetWindowText fills a 516-character buffer, and the title is cut at the
                         ' first null. The match is a case-insensitive substring test against
-                        ' AfterPara1. Message 16 is WM_CLOSE. Only the first IEFrame window found
+                        ' AfterPara1. The window is sent WM_CLOSE. Only the first IEFrame window found
                         ' is checked.
                         SearchWindowTitle = Left(ctitle.Value, InStr(ctitle.Value, Chr(0)) - 1)
                         If InStr(LCase(SearchWindowTitle), LCase(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara1)) > 0 Then
-                            PostMessage(ReturnHandle, 16, 0, 0)
+                            PostMessage(ReturnHandle, WM_CLOSE, 0, 0)
                         End If
                     End If
                     ChangeDefaultBrowser(1)
@@ -846,7 +846,7 @@ ExitFunction:
                     ForceQuit()
                     SetMyApplication()
 
-                    Dir(GetFolderPath(5), FileAttribute.Directory)
+                    Dir(GetFolderPath(FolderType.Document), FileAttribute.Directory)
 
                     RemoveFolder(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara3, 0)
                     If (ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara4.Length > 0) Then
@@ -870,7 +870,7 @@ ExitFunction:
                         ReturnValue = GetWindowText(ReturnHandle, ctitle.Value, Len(ctitle.Value))
                         SearchWindowTitle = Left(ctitle.Value, InStr(ctitle.Value, Chr(0)) - 1)
                         If InStr(LCase(SearchWindowTitle), LCase(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara3)) > 0 Then
-                            PostMessage(ReturnHandle, 16, 0, 0)
+                            PostMessage(ReturnHandle, WM_CLOSE, 0, 0)
                         End If
                     End If
                     ChangeDefaultBrowser(1)
@@ -897,8 +897,7 @@ ExitFunction:
                     QuitApp()
                     SetMyApplication()
                 Case 136 'リサーチオプション
-                    ' &H80000002 is HKEY_LOCAL_MACHINE.
-                    ReturnValue = RegOpenKeyEx(&H80000002, "SOFTWARE\Microsoft\Office\11.0\Common\Research\PC", 0, 63, HKey)
+                    ReturnValue = RegOpenKeyEx(HKEY_LOCAL_MACHINE, "SOFTWARE\Microsoft\Office\11.0\Common\Research\PC", 0, 63, HKey)
 
                     If HKey <> 0 Then ReturnValue = QueryValueEx(HKey, "PD", htypevalue)
                     If Len(htypevalue) > 0 Then
@@ -1142,11 +1141,11 @@ ExitFunction:
         ' The name is built from minute and millisecond without padding, so it can repeat. At
         ' 12:34:56.007 it is "mcastemp347.xml", the same as at minute 3 with millisecond 47.
         ' DeleteXMLTempFile removes every "mcastemp*" file.
-        GetXMLTempFileName = GetFolderPath(5) & "\mcastemp" & now.Minute.ToString & now.Millisecond.ToString & ".xml"
+        GetXMLTempFileName = GetFolderPath(FolderType.Document) & "\mcastemp" & now.Minute.ToString & now.Millisecond.ToString & ".xml"
     End Function
 
     Public Sub DeleteXMLTempFile()
-        Dim ExcelXMLFile As String = GetFolderPath(5) & "\mcastemp" & "*.*"
+        Dim ExcelXMLFile As String = GetFolderPath(FolderType.Document) & "\mcastemp" & "*.*"
         If FileExist(ExcelXMLFile) Then
             Kill(ExcelXMLFile)
         End If

@@ -121,9 +121,9 @@ Module Question1
         ' the source copy and BeforePara2 is the target in the Documents folder.
         ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).BeforeQuestion = 101
         ' SourceDir is joined to the file name with no separator, so it must end in a backslash.
-        ' The next line adds its backslash explicitly after GetFolderPath(5).
+        ' The next line adds its backslash explicitly after GetFolderPath(FolderType.Document).
         ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).BeforePara1 = SourceDir & "子供PC教育市場分析.docx"
-        ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\子供PC教育市場分析.docx"
+        ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).BeforePara2 = GetFolderPath(FolderType.Document) & "\子供PC教育市場分析.docx"
         ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).AfterQuestion = 107
         ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).AfterPara1 = ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).BeforePara2
         intQuestionNum = intQuestionNum + 1
@@ -476,7 +476,7 @@ Module Question1
         ' The extension ends in "*", so this is a pattern rather than one file name. Where it is
         ' expanded, it matches any extension starting with "pp", for example コアラクイズ.ppsx or
         ' コアラクイズ.pps.
-        ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\コアラクイズ.pp*"
+        ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).AfterPara1 = GetFolderPath(FolderType.Document) & "\コアラクイズ.pp*"
         intQuestionNum = intQuestionNum + 1
 
         ShikenInfo(intMonth, intQuestionNum).QuestionFile = "p01-31.pptx"
@@ -547,15 +547,15 @@ Module Question1
         ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).AfterQuestion = 180
         ' AfterPara1 to AfterPara3 name a folder with no extension, while AfterPara4 below names a
         ' file.
-        ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\PC生活宣伝"
+        ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).AfterPara1 = GetFolderPath(FolderType.Document) & "\PC生活宣伝"
         ' AfterPara1 to AfterPara3 differ only in how "PC" is written: half-width "PC", full-width
         ' "ＰＣ" and full-width lowercase "ｐｃ". If the folder name in the task text changes, change
         ' all three together.
-        ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).AfterPara2 = GetFolderPath(5) & "\ＰＣ生活宣伝"
-        ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).AfterPara3 = GetFolderPath(5) & "\ｐｃ生活宣伝"
+        ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).AfterPara2 = GetFolderPath(FolderType.Document) & "\ＰＣ生活宣伝"
+        ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).AfterPara3 = GetFolderPath(FolderType.Document) & "\ｐｃ生活宣伝"
         ' This is the same file name that p01-06 places in the Documents folder. Here it is a full
         ' path, while BeforePara2 above holds only the bare name.
-        ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).AfterPara4 = GetFolderPath(5) & "\子供PC教育市場分析.docx"
+        ShikenInfo(intMonth, intQuestionNum).QuestionInfo(0).AfterPara4 = GetFolderPath(FolderType.Document) & "\子供PC教育市場分析.docx"
         intQuestionNum = intQuestionNum + 1
 
         ShikenInfo(intMonth, intQuestionNum).QuestionFile = "p01-35.pptx"

@@ -101,7 +101,7 @@ Module Question2
         ' The path ends in ".*", which fixes the base name but not the extension. The base name
         ' must match the file name given in the task text exactly, or the pattern names a
         ' different file from the one the user is told to save.
-        ShikenInfo(nn, mm).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\パソコン生活の参考資料.*"
+        ShikenInfo(nn, mm).QuestionInfo(0).AfterPara1 = GetFolderPath(FolderType.Document) & "\パソコン生活の参考資料.*"
         mm = mm + 1
         ShikenInfo(nn, mm).QuestionFile = "p02-06.pptx"
         ShikenInfo(nn, mm).Question = "次の操作を実行してください。"
@@ -364,7 +364,7 @@ Module Question2
         ShikenInfo(nn, mm).QuestionInfo(0).AfterQuestion = constCheckFile
         ' Same ".*" pattern as slot 4; the base name must stay identical to 「パワー宅配サービス」 in the
         ' task text.
-        ShikenInfo(nn, mm).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\パワー宅配サービス.*"
+        ShikenInfo(nn, mm).QuestionInfo(0).AfterPara1 = GetFolderPath(FolderType.Document) & "\パワー宅配サービス.*"
         mm = mm + 1
         ShikenInfo(nn, mm).QuestionFile = "p02-25.pptx"
         ShikenInfo(nn, mm).Question = "次の操作を実行してください。"
@@ -395,13 +395,13 @@ Module Question2
         ShikenInfo(nn, mm).QuestionInfo(0).SyouTask = constTask1    '問題を解く
         ShikenInfo(nn, mm).QuestionInfo(0).Point1 = constai1
         ' Before the task, constCopyFile gets two paths. BeforePara1 points into SourceDir, and
-        ' BeforePara2 points into the GetFolderPath(5) folder, the same base the save checks in
+        ' BeforePara2 points into the GetFolderPath(FolderType.Document) folder, the same base the save checks in
         ' this set use.
         ShikenInfo(nn, mm).QuestionInfo(0).BeforeQuestion = constCopyFile
-        ' SourceDir is joined with no separator, so it has to end in one. The GetFolderPath(5)
+        ' SourceDir is joined with no separator, so it has to end in one. The GetFolderPath(FolderType.Document)
         ' paths instead get a leading backslash added here.
         ShikenInfo(nn, mm).QuestionInfo(0).BeforePara1 = SourceDir & "音楽教室の案内.pptx"
-        ShikenInfo(nn, mm).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\音楽教室の案内.pptx"
+        ShikenInfo(nn, mm).QuestionInfo(0).BeforePara2 = GetFolderPath(FolderType.Document) & "\音楽教室の案内.pptx"
         ' This is the only task in the set whose after-step is constSupport.
         ShikenInfo(nn, mm).QuestionInfo(0).AfterQuestion = constSupport
         ' AfterPara1 copies BeforePara2, so this line must stay below the BeforePara2 assignment.
@@ -596,6 +596,6 @@ Module Question2
         ' Unlike the other save tasks, AfterPara1 here names one exact file ending in .rtf,
         ' matching the rich text format the task asks for, rather than a ".*" pattern. The base
         ' name must stay identical to 「日経電気新製品発表会」 in the task text.
-        ShikenInfo(nn, mm).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\日経電気新製品発表会.rtf"
+        ShikenInfo(nn, mm).QuestionInfo(0).AfterPara1 = GetFolderPath(FolderType.Document) & "\日経電気新製品発表会.rtf"
     End Sub
 End Module

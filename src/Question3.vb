@@ -116,7 +116,7 @@ Module Question3
         ShikenInfo(i, j).QuestionInfo(0).BeforePara1 = SourceDir & "BP大学就職活動説明会.pptx"
         ' Here a "\" is inserted between the GetFolderPath result and the name. If that result
         ' ever ended in a separator, the path would contain a doubled separator.
-        ShikenInfo(i, j).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\" & "BP大学就職活動説明会.pptx"
+        ShikenInfo(i, j).QuestionInfo(0).BeforePara2 = GetFolderPath(FolderType.Document) & "\" & "BP大学就職活動説明会.pptx"
         ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = 115
         ' AfterPara1 copies BeforePara2 rather than repeating the expression, so the after-step
         ' always acts on the same path the before-step used. Change BeforePara2 and this follows.
@@ -322,7 +322,7 @@ Module Question3
         ShikenInfo(i, j).QuestionInfo(0).Point1 = 1
         ShikenInfo(i, j).QuestionInfo(0).BeforeQuestion = 101
         ShikenInfo(i, j).QuestionInfo(0).BeforePara1 = SourceDir & "南国の果物.pptx"
-        ShikenInfo(i, j).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\" & "南国の果物.pptx"
+        ShikenInfo(i, j).QuestionInfo(0).BeforePara2 = GetFolderPath(FolderType.Document) & "\" & "南国の果物.pptx"
         ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = 114
         ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = ShikenInfo(i, j).QuestionInfo(0).BeforePara2
 
@@ -470,10 +470,10 @@ Module Question3
         ShikenInfo(i, j).QuestionInfo(0).BeforePara1 = "この問題を解答するには、PDF形式の保存に対応したアドインプログラムが必要です。"
         ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = 116
         ' The ".*" leaves the extension open, so the check is not tied to one file type.
-        ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\" & "第15期営業報告書.*"
+        ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = GetFolderPath(FolderType.Document) & "\" & "第15期営業報告書.*"
         ' A second pattern with a space after 第15期 is also given, so either spelling of the saved
-        ' name is covered. Both patterns look only in the GetFolderPath(5) folder.
-        ShikenInfo(i, j).QuestionInfo(0).AfterPara2 = GetFolderPath(5) & "\" & "第15期 営業報告書.*"
+        ' name is covered. Both patterns look only in the GetFolderPath(FolderType.Document) folder.
+        ShikenInfo(i, j).QuestionInfo(0).AfterPara2 = GetFolderPath(FolderType.Document) & "\" & "第15期 営業報告書.*"
 
         j = j + 1
         ShikenInfo(i, j).QuestionFile = "p03-23.pptx"
@@ -625,7 +625,7 @@ Module Question3
         ' This task sets an AfterQuestion with no BeforeQuestion. The ".*" pattern matches the
         ' saved file whatever extension it was given.
         ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = 114
-        ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\" & "日経電気新製品発表会.*"
+        ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = GetFolderPath(FolderType.Document) & "\" & "日経電気新製品発表会.*"
 
         j = j + 1
         ShikenInfo(i, j).QuestionFile = "p03-32.pptx"
@@ -663,10 +663,10 @@ Module Question3
         ShikenInfo(i, j).QuestionInfo(0).Point1 = 1
         ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = 108
         ' "記念日PNG*.*" also matches names with extra characters after 記念日PNG. The same pattern is
-        ' given for two folders, GetFolderPath(39) and GetFolderPath(5), so AfterQuestion 108
+        ' given for two folders, GetFolderPath(39) and GetFolderPath(FolderType.Document), so AfterQuestion 108
         ' receives two locations.
         ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = GetFolderPath(39) & "\" & "記念日PNG*.*"
-        ShikenInfo(i, j).QuestionInfo(0).AfterPara2 = GetFolderPath(5) & "\" & "記念日PNG*.*"
+        ShikenInfo(i, j).QuestionInfo(0).AfterPara2 = GetFolderPath(FolderType.Document) & "\" & "記念日PNG*.*"
 
         j = j + 1
         ShikenInfo(i, j).QuestionFile = "p03-34.pptx"
@@ -733,7 +733,7 @@ Module Question3
         ShikenInfo(i, j).QuestionInfo(0).Point1 = 1
         ShikenInfo(i, j).QuestionInfo(0).BeforeQuestion = 101
         ShikenInfo(i, j).QuestionInfo(0).BeforePara1 = SourceDir & "オープンキャンパス2010.pptx"
-        ShikenInfo(i, j).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\" & "オープンキャンパス2010.pptx"
+        ShikenInfo(i, j).QuestionInfo(0).BeforePara2 = GetFolderPath(FolderType.Document) & "\" & "オープンキャンパス2010.pptx"
         ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = 114
         ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = ShikenInfo(i, j).QuestionInfo(0).BeforePara2
 
@@ -758,14 +758,14 @@ Module Question3
         ShikenInfo(i, j).QuestionInfo(0).BeforePara1 = ""
         ShikenInfo(i, j).QuestionInfo(0).BeforePara2 = "このスライドについて.txt"
 
-        ' Code 180 takes four full paths, all under GetFolderPath(5). AfterPara1 is the folder
+        ' Code 180 takes four full paths, all under GetFolderPath(FolderType.Document). AfterPara1 is the folder
         ' name from the instruction, and AfterPara2 is a second folder name without the の.
         ' AfterPara3 and AfterPara4 are a third folder name and the text file set in BeforePara2.
         ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = 180
-        ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\" & "南国の紹介"
-        ShikenInfo(i, j).QuestionInfo(0).AfterPara2 = GetFolderPath(5) & "\" & "南国紹介"
-        ShikenInfo(i, j).QuestionInfo(0).AfterPara3 = GetFolderPath(5) & "\" & "南国の果物"
-        ShikenInfo(i, j).QuestionInfo(0).AfterPara4 = GetFolderPath(5) & "\" & "このスライドについて.txt"
+        ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = GetFolderPath(FolderType.Document) & "\" & "南国の紹介"
+        ShikenInfo(i, j).QuestionInfo(0).AfterPara2 = GetFolderPath(FolderType.Document) & "\" & "南国紹介"
+        ShikenInfo(i, j).QuestionInfo(0).AfterPara3 = GetFolderPath(FolderType.Document) & "\" & "南国の果物"
+        ShikenInfo(i, j).QuestionInfo(0).AfterPara4 = GetFolderPath(FolderType.Document) & "\" & "このスライドについて.txt"
 
         j = j + 1
         ShikenInfo(i, j).QuestionFile = "p03-39.pptx"

@@ -435,7 +435,7 @@ Module Question4
         ' them. The base name matches the file name in the task text, and ".*" leaves the
         ' extension open.
         ShikenInfo(Shiken, Mondai).QuestionInfo(0).AfterQuestion = 114
-        ShikenInfo(Shiken, Mondai).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\オンライントレード入門.*"
+        ShikenInfo(Shiken, Mondai).QuestionInfo(0).AfterPara1 = GetFolderPath(FolderType.Document) & "\オンライントレード入門.*"
         Mondai = Mondai + 1
 
         ShikenInfo(Shiken, Mondai).QuestionFile = "p04-27.pptx"
@@ -496,7 +496,7 @@ Module Question4
         ShikenInfo(Shiken, Mondai).QuestionInfo(0).AfterQuestion = 114
         ' The pattern uses this exercise file's own base name, "p04-30", because the task saves
         ' over the file in place rather than under a new name.
-        ShikenInfo(Shiken, Mondai).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\p04-30.*"
+        ShikenInfo(Shiken, Mondai).QuestionInfo(0).AfterPara1 = GetFolderPath(FolderType.Document) & "\p04-30.*"
         Mondai = Mondai + 1
 
         ShikenInfo(Shiken, Mondai).QuestionFile = "p04-31.pptx"
@@ -629,7 +629,7 @@ Module Question4
         ' Check 116 appears only on this task in this set. The base name matches the file name the
         ' task text asks for, with the extension left open by ".*".
         ShikenInfo(Shiken, Mondai).QuestionInfo(0).AfterQuestion = 116
-        ShikenInfo(Shiken, Mondai).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\BP大学オープンキャンパス.*"
+        ShikenInfo(Shiken, Mondai).QuestionInfo(0).AfterPara1 = GetFolderPath(FolderType.Document) & "\BP大学オープンキャンパス.*"
         Mondai = Mondai + 1
 
         ' This is the last task and writes slot 39. No "Mondai = Mondai + 1" follows it, so Mondai

@@ -118,7 +118,7 @@ Module Question5
         ShikenInfo(oA, oB).QuestionInfo(0).AfterQuestion = 114
         ' GetFolderPath returns a folder without a trailing separator, so the file name is
         ' appended with a leading "\".
-        ShikenInfo(oA, oB).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\mcastemp.xml"
+        ShikenInfo(oA, oB).QuestionInfo(0).AfterPara1 = GetFolderPath(FolderType.Document) & "\mcastemp.xml"
 
         oB = oB + 1
 
@@ -406,7 +406,7 @@ Module Question5
         ' with one, unlike the GetFolderPath results, which get "\" added.
         ShikenInfo(oA, oB).QuestionInfo(0).BeforePara1 = SourceDir & "BPシステム会社案内.pptx"
         ' The file name here must match the presentation named in the wording (BPシステム会社案内).
-        ShikenInfo(oA, oB).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\BPシステム会社案内.pptx"
+        ShikenInfo(oA, oB).QuestionInfo(0).BeforePara2 = GetFolderPath(FolderType.Document) & "\BPシステム会社案内.pptx"
         ShikenInfo(oA, oB).QuestionInfo(0).AfterQuestion = 114
         ' AfterPara1 is copied from BeforePara2, so the after-step receives exactly the path the
         ' before-step wrote to. It must stay after the BeforePara2 assignment; otherwise it would
@@ -551,7 +551,7 @@ Module Question5
         ShikenInfo(oA, oB).QuestionInfo(0).SyouTask = 1
         ShikenInfo(oA, oB).QuestionInfo(0).Point1 = 1
         ShikenInfo(oA, oB).QuestionInfo(0).AfterQuestion = 114
-        ShikenInfo(oA, oB).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\mcastemp.xml"
+        ShikenInfo(oA, oB).QuestionInfo(0).AfterPara1 = GetFolderPath(FolderType.Document) & "\mcastemp.xml"
 
         oB = oB + 1
 
@@ -615,7 +615,7 @@ Module Question5
         ShikenInfo(oA, oB).QuestionInfo(0).SyouTask = 1
         ShikenInfo(oA, oB).QuestionInfo(0).Point1 = 1
         ShikenInfo(oA, oB).QuestionInfo(0).AfterQuestion = 114
-        ShikenInfo(oA, oB).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\mcastemp.xml"
+        ShikenInfo(oA, oB).QuestionInfo(0).AfterPara1 = GetFolderPath(FolderType.Document) & "\mcastemp.xml"
 
         oB = oB + 1
 
@@ -650,7 +650,7 @@ Module Question5
         ShikenInfo(oA, oB).QuestionInfo(0).AfterQuestion = 114
         ' The ".*" extension matches any file named 堀川めぐり in that folder, whatever format it was
         ' saved in. The base name must match the file name given in the wording.
-        ShikenInfo(oA, oB).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\堀川めぐり.*"
+        ShikenInfo(oA, oB).QuestionInfo(0).AfterPara1 = GetFolderPath(FolderType.Document) & "\堀川めぐり.*"
 
         oB = oB + 1
 
@@ -670,7 +670,7 @@ Module Question5
         ' 115 here, 114 there.
         ShikenInfo(oA, oB).QuestionInfo(0).BeforeQuestion = 101
         ShikenInfo(oA, oB).QuestionInfo(0).BeforePara1 = SourceDir & "BPシステム会社案内.pptx"
-        ShikenInfo(oA, oB).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\BPシステム会社案内.pptx"
+        ShikenInfo(oA, oB).QuestionInfo(0).BeforePara2 = GetFolderPath(FolderType.Document) & "\BPシステム会社案内.pptx"
         ShikenInfo(oA, oB).QuestionInfo(0).AfterQuestion = 115
         ' As in task 23, AfterPara1 is taken from BeforePara2, so it must be assigned after
         ' BeforePara2.

@@ -322,12 +322,12 @@ ErrExit:
 		On Error GoTo NonExit
 		If FolderName = vbNullString Then Exit Function
 		
-		' A path containing ":" or "\\", or a rooted one, is used as given. Any other path is joined to folder 5
-		' (CSIDL_PERSONAL) with exactly one backslash between them.
+		' A path containing ":" or "\\", or a rooted one, is used as given. Any other path is joined to the Documents
+		' folder with exactly one backslash between them.
 		If (InStr(FolderName, ":") <> 0) Or (InStr(FolderName, "\\") <> 0) Or Path.IsPathRooted(FolderName) Then
 			s = FolderName
 		Else
-			ret = SHGetFolderPath(0, 5, 0, 0, pth.Value)
+			ret = SHGetFolderPath(0, FolderType.Document, 0, 0, pth.Value)
 			s = Left(pth.Value, InStr(pth.Value, Chr(0)) - 1)
 			If Right(s, 1) = "\" Then
 				If Left(FolderName, 1) = "\" Then
@@ -368,7 +368,7 @@ NonExit:
 		If (InStr(FileName, ":") <> 0) Or (InStr(FileName, "\\") <> 0) Or Path.IsPathRooted(FileName) Then
 			s = FileName
 		Else
-			s = GetFolderPath(5)
+			s = GetFolderPath(FolderType.Document)
 			If Right(s, 1) = "\" Then
 				If Left(FileName, 1) = "\" Then
 					s = s & Mid(FileName, 2)
