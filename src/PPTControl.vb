@@ -253,9 +253,6 @@ ExitFunction:
 
     Public Sub ActivateQuestion()
         On Error Resume Next
-        Dim GyoNo As Integer
-        Dim tmpStr As String
-        tmpStr = SourceDir
         ' Defaults used when the sizing below fails under Resume Next; otherwise they are
         ' overwritten with the actual window rectangle.
         StartRect_Width = 800
@@ -288,11 +285,11 @@ ExitFunction:
             QuestionFileName = MyApp.Presentations.Add(MsoTriState.msoTrue).Name
             PreviousFileName = QuestionFileName
         ElseIf QuestionFileName <> "" Then
-            If FileExist(tmpStr & QuestionFileName) Then
+            If FileExist(SourceDir & QuestionFileName) Then
                 ' A copy is opened from the Documents folder, so the source in SourceDir is never
                 ' edited. SourceDir must end with a path separator because the names are joined
                 ' directly.
-                FileCopy(tmpStr & QuestionFileName, GetFolderPath(FolderType.Document) & "\" & QuestionFileName)
+                FileCopy(SourceDir & QuestionFileName, GetFolderPath(FolderType.Document) & "\" & QuestionFileName)
                 ' Clears attributes carried over from the source, such as read-only, so the copy
                 ' can be edited and later deleted.
                 SetAttr(GetFolderPath(FolderType.Document) & "\" & QuestionFileName, vbNormal)
@@ -356,26 +353,19 @@ ExitFunction:
         On Error Resume Next
         MyAppActivatePre()
 
-        Dim AfterFlg As Boolean
+        Dim BeforeFlg As Boolean
         Dim KeepCount As Short
-        Dim AccountName As Object
-        Dim SearchTitle As String
-        Dim SearchWindowTitle As String
-        Dim ReturnValue As Integer
-        Dim ReturnHandle As Integer
-        Dim hMenu As Integer
-        Dim i As Integer
-        AfterFlg = False
+        Dim TargetDir As String
+        BeforeFlg = False
         For KeepCount = 0 To 3
             If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforeQuestion <> 0 Then
-                AfterFlg = True
+                BeforeFlg = True
                 Exit For
             End If
         Next
         ' With all four BeforeQuestion codes at 0 the sub returns early, so EveUserOperation runs
         ' only when at least one code is set.
-        If AfterFlg = False Then Exit Sub
-        AccountName = ""
+        If BeforeFlg = False Then Exit Sub
         For KeepCount = 0 To 3
             Select Case ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforeQuestion
                 Case 101 'ファイルコピー
@@ -391,27 +381,27 @@ ExitFunction:
                     ' CSIDL 39 is My Pictures. BeforePara1 is joined without a separator, so it
                     ' must begin with "\"; when it is empty the files go straight into the folder
                     ' and no MkDir runs.
-                    SearchTitle = GetFolderPath(39) & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara1 & "\"
+                    TargetDir = GetFolderPath(39) & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara1 & "\"
                     If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara1 <> "" Then
-                        MkDir(SearchTitle)
+                        MkDir(TargetDir)
                     End If
                     ' BeforePara2 is always copied; Para3 to Para6 are copied only when not empty.
-                    FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara2, SearchTitle & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara2)
-                    If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara3 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara3, SearchTitle & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara3)
-                    If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara4 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara4, SearchTitle & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara4)
-                    If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara5 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara5, SearchTitle & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara5)
-                    If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara6 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara6, SearchTitle & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara6)
+                    FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara2, TargetDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara2)
+                    If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara3 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara3, TargetDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara3)
+                    If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara4 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara4, TargetDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara4)
+                    If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara5 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara5, TargetDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara5)
+                    If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara6 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara6, TargetDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara6)
                 Case 108 'My Documents 配下
                     ' Same as case 107, but under My Documents.
-                    SearchTitle = GetFolderPath(FolderType.Document) & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara1 & "\"
+                    TargetDir = GetFolderPath(FolderType.Document) & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara1 & "\"
                     If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara1 <> "" Then
-                        MkDir(SearchTitle)
+                        MkDir(TargetDir)
                     End If
-                    FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara2, SearchTitle & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara2)
-                    If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara3 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara3, SearchTitle & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara3)
-                    If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara4 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara4, SearchTitle & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara4)
-                    If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara5 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara5, SearchTitle & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara5)
-                    If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara6 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara6, SearchTitle & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara6)
+                    FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara2, TargetDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara2)
+                    If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara3 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara3, TargetDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara3)
+                    If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara4 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara4, TargetDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara4)
+                    If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara5 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara5, TargetDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara5)
+                    If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara6 <> "" Then FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara6, TargetDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara6)
                 Case 110 'フォルダ作成
                     MkDir(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara1)
                     ' The second folder is optional.
@@ -421,11 +411,11 @@ ExitFunction:
                     FileCopy(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara2, ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara3)
                 Case 112
                 Case 129
-                    Dim Tmp_SiyouDir As String
-                    Tmp_SiyouDir = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles) & "\Common Files\Microsoft Shared\OFFICE14\"
+                    Dim OfficeSharedDir As String
+                    OfficeSharedDir = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles) & "\Common Files\Microsoft Shared\OFFICE14\"
                     ' When the shared PDF export library is missing, BeforePara1 is shown to the
                     ' user as the message.
-                    If System.IO.File.Exists(Tmp_SiyouDir & "EXP_PDF.DLL") And System.IO.File.Exists(Tmp_SiyouDir & "EXP_PDF.DLL") Then
+                    If System.IO.File.Exists(OfficeSharedDir & "EXP_PDF.DLL") And System.IO.File.Exists(OfficeSharedDir & "EXP_PDF.DLL") Then
                     Else
                         System.Windows.Forms.MessageBox.Show(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara1, My.Application.Info.Title, _
                                         System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
@@ -469,7 +459,7 @@ ExitFunction:
 
     Public Sub ResetAllOptions()
         On Error Resume Next
-        Dim AccountName As Object = ""
+        Dim RegValue As Object = ""
         ' The old backup is removed first so that a backup exists only when a ribbon file exists
         ' now. RestoreAllOptions relies on this to tell whether the user had a ribbon file before
         ' the session.
@@ -486,30 +476,30 @@ ExitFunction:
         ' must run only once before a restore; a second run would save the exam values as the
         ' originals.
         PowerPointSpellingOptions = -1
-        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "PowerPointSpellingOptions", AccountName) Then
-            If IsNumeric(AccountName) Then PowerPointSpellingOptions = CInt(AccountName)
+        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "PowerPointSpellingOptions", RegValue) Then
+            If IsNumeric(RegValue) Then PowerPointSpellingOptions = CInt(RegValue)
         End If
         If PowerPointSpellingOptions <> 1 Then
             RegOpenSetValue(HKEY_CURRENT_USER, RegProofingTools, "PowerPointSpellingOptions", REG_DWORD, 1)
         End If
         IgnoreUpperCase = -1
-        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreUpperCase", AccountName) Then
-            If IsNumeric(AccountName) Then IgnoreUpperCase = CInt(AccountName)
+        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreUpperCase", RegValue) Then
+            If IsNumeric(RegValue) Then IgnoreUpperCase = CInt(RegValue)
         End If
         If IgnoreUpperCase <> 0 Then
             RegOpenSetValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreUpperCase", REG_DWORD, 0)
         End If
         IgnoreInternetFileAddresses = -1
-        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreInternetFileAddresses", AccountName) Then
-            If IsNumeric(AccountName) Then IgnoreInternetFileAddresses = CInt(AccountName)
+        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreInternetFileAddresses", RegValue) Then
+            If IsNumeric(RegValue) Then IgnoreInternetFileAddresses = CInt(RegValue)
         End If
         If IgnoreInternetFileAddresses <> 0 Then
             RegOpenSetValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreInternetFileAddresses", REG_DWORD, 0)
         End If
 
         DefaultFormat = -1
-        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "DefaultFormat", AccountName) Then
-            If IsNumeric(AccountName) Then DefaultFormat = CInt(AccountName)
+        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "DefaultFormat", RegValue) Then
+            If IsNumeric(RegValue) Then DefaultFormat = CInt(RegValue)
         End If
         If DefaultFormat <> 27 Then
             RegOpenSetValue(HKEY_CURRENT_USER, RegOptions, "DefaultFormat", REG_DWORD, 27) 'Format to Office Standard.
@@ -517,24 +507,24 @@ ExitFunction:
         End If
 
         SaveAutoRecoveryInfo = -1
-        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "SaveAutoRecoveryInfo", AccountName) Then
-            If IsNumeric(AccountName) Then SaveAutoRecoveryInfo = CInt(AccountName)
+        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "SaveAutoRecoveryInfo", RegValue) Then
+            If IsNumeric(RegValue) Then SaveAutoRecoveryInfo = CInt(RegValue)
         End If
         If SaveAutoRecoveryInfo <> 0 Then
             RegOpenSetValue(HKEY_CURRENT_USER, RegOptions, "SaveAutoRecoveryInfo", REG_DWORD, 0)
         End If
 
         FrequencyToSaveAutoRecoveryInfo = -1
-        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "FrequencyToSaveAutoRecoveryInfo", AccountName) Then
-            If IsNumeric(AccountName) Then FrequencyToSaveAutoRecoveryInfo = CInt(AccountName)
+        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "FrequencyToSaveAutoRecoveryInfo", RegValue) Then
+            If IsNumeric(RegValue) Then FrequencyToSaveAutoRecoveryInfo = CInt(RegValue)
         End If
         If FrequencyToSaveAutoRecoveryInfo <> 10 Then
             RegOpenSetValue(HKEY_CURRENT_USER, RegOptions, "FrequencyToSaveAutoRecoveryInfo", REG_DWORD, 10)
         End If
 
         QuickAccessToolbarStyle = -1
-        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegToolbars, "QuickAccessToolbarStyle", AccountName) Then
-            If IsNumeric(AccountName) Then QuickAccessToolbarStyle = CInt(AccountName)
+        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegToolbars, "QuickAccessToolbarStyle", RegValue) Then
+            If IsNumeric(RegValue) Then QuickAccessToolbarStyle = CInt(RegValue)
         End If
         If QuickAccessToolbarStyle <> 0 Then
             RegOpenSetValue(HKEY_CURRENT_USER, RegToolbars, "QuickAccessToolbarStyle", REG_DWORD, 0)
@@ -549,8 +539,8 @@ ExitFunction:
         Dim FormatOptions As Integer
         Dim RecoveryOptions As Integer
         Dim ToolbarsOptions As Integer
-        Dim AccountName As Object
-        AccountName = ""
+        Dim RegValue As Object
+        RegValue = ""
         ' No backup means the user had no ribbon file before the session, so any file found now
         ' was created during it. PowerPoint is quit first so the file is not in use when it is
         ' deleted.
@@ -565,8 +555,8 @@ ExitFunction:
         End If
 
         SpelOptions = -1
-        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "PowerPointSpellingOptions", AccountName) Then
-            If IsNumeric(AccountName) Then SpelOptions = CInt(AccountName)
+        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "PowerPointSpellingOptions", RegValue) Then
+            If IsNumeric(RegValue) Then SpelOptions = CInt(RegValue)
         End If
         If PowerPointSpellingOptions = -1 Then
             RegOpenDeleteValue(HKEY_CURRENT_USER, RegProofingTools, "PowerPointSpellingOptions")
@@ -574,8 +564,8 @@ ExitFunction:
             RegOpenSetValue(HKEY_CURRENT_USER, RegProofingTools, "PowerPointSpellingOptions", REG_DWORD, PowerPointSpellingOptions)
         End If
         UpperOptions = -1
-        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreUpperCase", AccountName) Then
-            If IsNumeric(AccountName) Then UpperOptions = CInt(AccountName)
+        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreUpperCase", RegValue) Then
+            If IsNumeric(RegValue) Then UpperOptions = CInt(RegValue)
         End If
         If IgnoreUpperCase = -1 Then
             RegOpenDeleteValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreUpperCase")
@@ -583,8 +573,8 @@ ExitFunction:
             RegOpenSetValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreUpperCase", REG_DWORD, IgnoreUpperCase)
         End If
         InternetOptions = -1
-        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreInternetFileAddresses", AccountName) Then
-            If IsNumeric(AccountName) Then InternetOptions = CInt(AccountName)
+        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreInternetFileAddresses", RegValue) Then
+            If IsNumeric(RegValue) Then InternetOptions = CInt(RegValue)
         End If
         If IgnoreInternetFileAddresses = -1 Then
             RegOpenDeleteValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreInternetFileAddresses")
@@ -599,8 +589,8 @@ ExitFunction:
         End If
 
         FormatOptions = -1
-        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "DefaultFormat", AccountName) Then
-            If IsNumeric(AccountName) Then FormatOptions = CInt(AccountName)
+        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "DefaultFormat", RegValue) Then
+            If IsNumeric(RegValue) Then FormatOptions = CInt(RegValue)
         End If
 
         If DefaultFormat = -1 Then
@@ -609,8 +599,8 @@ ExitFunction:
             RegOpenSetValue(HKEY_CURRENT_USER, RegOptions, "DefaultFormat", REG_DWORD, DefaultFormat)
         End If
         RecoveryOptions = -1
-        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "SaveAutoRecoveryInfo", AccountName) Then
-            If IsNumeric(AccountName) Then RecoveryOptions = CInt(AccountName)
+        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "SaveAutoRecoveryInfo", RegValue) Then
+            If IsNumeric(RegValue) Then RecoveryOptions = CInt(RegValue)
         End If
         If SaveAutoRecoveryInfo = -1 Then
             RegOpenDeleteValue(HKEY_CURRENT_USER, RegOptions, "SaveAutoRecoveryInfo")
@@ -619,8 +609,8 @@ ExitFunction:
         End If
         Dim ResAutoMinute As Integer
         ResAutoMinute = -1
-        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "FrequencyToSaveAutoRecoveryInfo", AccountName) Then
-            If IsNumeric(AccountName) Then ResAutoMinute = CInt(AccountName)
+        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "FrequencyToSaveAutoRecoveryInfo", RegValue) Then
+            If IsNumeric(RegValue) Then ResAutoMinute = CInt(RegValue)
         End If
         If FrequencyToSaveAutoRecoveryInfo = -1 Then
             RegOpenDeleteValue(HKEY_CURRENT_USER, RegOptions, "FrequencyToSaveAutoRecoveryInfo")
@@ -628,8 +618,8 @@ ExitFunction:
             RegOpenSetValue(HKEY_CURRENT_USER, RegOptions, "FrequencyToSaveAutoRecoveryInfo", REG_DWORD, FrequencyToSaveAutoRecoveryInfo)
         End If
         ToolbarsOptions = -1
-        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegToolbars, "QuickAccessToolbarStyle", AccountName) Then
-            If IsNumeric(AccountName) Then ToolbarsOptions = CInt(AccountName)
+        If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegToolbars, "QuickAccessToolbarStyle", RegValue) Then
+            If IsNumeric(RegValue) Then ToolbarsOptions = CInt(RegValue)
         End If
         If QuickAccessToolbarStyle = -1 Then
             RegOpenDeleteValue(HKEY_CURRENT_USER, RegToolbars, "QuickAccessToolbarStyle")
@@ -672,26 +662,20 @@ ExitFunction:
         On Error Resume Next
         Dim AfterFlg As Boolean
         Dim KeepCount As Short
-        Dim SearchTitle As String
-        Dim SearchClassName As String
+        Dim TargetFile As String
         Dim SearchWindowTitle As String
         Dim ReturnValue As Integer
         Dim ReturnHandle As Integer
-        Dim hMenu As Integer
-        Dim i As Integer
-        Dim ctitle As FixedLengthString = New FixedLengthString(516) '
-        Dim HKey As Integer '
-        Dim AccountName As Object = "" '
-        Dim htypevalue As String '
-        Dim Seguro As String = "" '
-        Dim hResistry As Integer '
-        Dim Valor2 As String '
-        Dim Valor5 As Object '
+        Dim ctitle As FixedLengthString = New FixedLengthString(516)
+        Dim HKey As Integer
+        Dim RegValue As Object = ""
+        Dim htypevalue As String
+        Dim ActiveFullName As String = ""
 
         ' The active file's full path is captured before documents are closed, because
         ' ActivePresentation is gone afterwards. Cases 114 and 115 use it to delete the saved
         ' file.
-        If Not (IsNothing(MyApp.ActivePresentation.FullName)) Then Seguro = MyApp.ActivePresentation.FullName
+        If Not (IsNothing(MyApp.ActivePresentation.FullName)) Then ActiveFullName = MyApp.ActivePresentation.FullName
 
         MyAppActivatePre()
 
@@ -740,31 +724,31 @@ ExitFunction:
                 Case 106 'フォルダごとコピー
                     FileCopy(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara1, ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara2)
                 Case 107
-                    SearchTitle = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara1
-                    If Not DeleteAllHtmls(SearchTitle) Then
-                        Kill(SearchTitle)
+                    TargetFile = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara1
+                    If Not DeleteAllHtmls(TargetFile) Then
+                        Kill(TargetFile)
                     End If
                 Case 108 'My Documents配下のファイルを削除する
-                    SearchTitle = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara1
-                    If Not DeleteAllHtmls(SearchTitle) Then
-                        Kill(SearchTitle)
+                    TargetFile = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara1
+                    If Not DeleteAllHtmls(TargetFile) Then
+                        Kill(TargetFile)
                     End If
-                    SearchTitle = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara2
-                    If Not DeleteAllHtmls(SearchTitle) Then
-                        Kill(SearchTitle)
+                    TargetFile = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara2
+                    If Not DeleteAllHtmls(TargetFile) Then
+                        Kill(TargetFile)
                     End If
                 Case 109 'ファイル削除
-                    SearchTitle = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara1
-                    If Not DeleteAllHtmls(SearchTitle) Then
-                        Kill(SearchTitle)
+                    TargetFile = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara1
+                    If Not DeleteAllHtmls(TargetFile) Then
+                        Kill(TargetFile)
                     End If
-                    SearchTitle = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara2
-                    If Not DeleteAllHtmls(SearchTitle) Then
-                        Kill(SearchTitle)
+                    TargetFile = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara2
+                    If Not DeleteAllHtmls(TargetFile) Then
+                        Kill(TargetFile)
                     End If
-                    SearchTitle = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara3
-                    If Not DeleteAllHtmls(SearchTitle) Then
-                        Kill(SearchTitle)
+                    TargetFile = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara3
+                    If Not DeleteAllHtmls(TargetFile) Then
+                        Kill(TargetFile)
                     End If
                 Case 110 'フォルダ削除
                     ' Folder contents are deleted and the code waits 1 second before RmDir, which
@@ -797,23 +781,23 @@ ExitFunction:
                     CloseAllDocuments()
                 Case 114
                     CloseAllDocuments()
-                    SearchTitle = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara1
-                    If Not DeleteAllHtmls(SearchTitle) Then
+                    TargetFile = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara1
+                    If Not DeleteAllHtmls(TargetFile) Then
                         Kill(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara1)
                     End If
-                    If FileExist(Seguro) Then
-                        Kill(Seguro)
+                    If FileExist(ActiveFullName) Then
+                        Kill(ActiveFullName)
                     End If
 
                 Case 115
 
                     CloseAllDocuments()
-                    SearchTitle = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara1
-                    If FileExist(SearchTitle) Then
-                        Kill(SearchTitle)
+                    TargetFile = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara1
+                    If FileExist(TargetFile) Then
+                        Kill(TargetFile)
                     End If
-                    If FileExist(Seguro) Then
-                        Kill(Seguro)
+                    If FileExist(ActiveFullName) Then
+                        Kill(ActiveFullName)
                     End If
                     ForceQuit()
                     WaitSecond(3)
@@ -837,8 +821,8 @@ ExitFunction:
 
                 Case 120 'PowerPoint終了
                     CloseAllDocuments()
-                    SearchTitle = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara2
-                    If Not DeleteAllHtmls(SearchTitle) Then
+                    TargetFile = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara2
+                    If Not DeleteAllHtmls(TargetFile) Then
                         Kill(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara2)
                     End If
                     ' ForceQuit leaves MyApp as Nothing, so PowerPoint is created again before the
@@ -860,8 +844,8 @@ ExitFunction:
                     ChangeDefaultBrowser(1)
                 Case 133
                     CloseAllDocuments()
-                    SearchTitle = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara2
-                    If Not DeleteAllHtmls(SearchTitle) Then
+                    TargetFile = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara2
+                    If Not DeleteAllHtmls(TargetFile) Then
                         Kill(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara2)
                     End If
                     ReturnHandle = FindWindow("IEFrame", vbNullString)
@@ -878,8 +862,8 @@ ExitFunction:
                 Case 134
                     CloseAllDocuments()
                     MyApp.Visible = False
-                    SearchTitle = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara2
-                    If Not DeleteAllHtmls(SearchTitle) Then
+                    TargetFile = ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara2
+                    If Not DeleteAllHtmls(TargetFile) Then
                         Kill(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara2)
                     End If
 
@@ -955,22 +939,22 @@ ExitFunction:
                     Dim UpperOptions As Integer
                     Dim InternetOptions As Integer
                     SpelOptions = -1
-                    If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "PowerPointSpellingOptions", AccountName) Then
-                        If IsNumeric(AccountName) Then SpelOptions = CInt(AccountName)
+                    If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "PowerPointSpellingOptions", RegValue) Then
+                        If IsNumeric(RegValue) Then SpelOptions = CInt(RegValue)
                     End If
                     If SpelOptions <> 1 Then
                         RegOpenSetValue(HKEY_CURRENT_USER, RegProofingTools, "PowerPointSpellingOptions", REG_DWORD, 1)
                     End If
                     UpperOptions = -1
-                    If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreUpperCase", AccountName) Then
-                        If IsNumeric(AccountName) Then UpperOptions = CInt(AccountName)
+                    If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreUpperCase", RegValue) Then
+                        If IsNumeric(RegValue) Then UpperOptions = CInt(RegValue)
                     End If
                     If UpperOptions <> 0 Then
                         RegOpenSetValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreUpperCase", REG_DWORD, 0)
                     End If
                     InternetOptions = -1
-                    If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreInternetFileAddresses", AccountName) Then
-                        If IsNumeric(AccountName) Then InternetOptions = CInt(AccountName)
+                    If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreInternetFileAddresses", RegValue) Then
+                        If IsNumeric(RegValue) Then InternetOptions = CInt(RegValue)
                     End If
                     If InternetOptions <> 0 Then
                         RegOpenSetValue(HKEY_CURRENT_USER, RegProofingTools, "IgnoreInternetFileAddresses", REG_DWORD, 0)
@@ -983,8 +967,8 @@ ExitFunction:
                 Case 177 '規定の形式、規定値 27
                     Dim FormatOptions As Integer
                     FormatOptions = -1
-                    If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "DefaultFormat", AccountName) Then
-                        If IsNumeric(AccountName) Then FormatOptions = CInt(AccountName)
+                    If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "DefaultFormat", RegValue) Then
+                        If IsNumeric(RegValue) Then FormatOptions = CInt(RegValue)
                     End If
                     If FormatOptions <> 27 Then
                         RegOpenSetValue(HKEY_CURRENT_USER, RegOptions, "DefaultFormat", REG_DWORD, 27)
@@ -997,15 +981,15 @@ ExitFunction:
                     Dim ResAutoMinute As Integer
                     RecoveryOld = -1
                     ResAutoMinute = -1
-                    If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "SaveAutoRecoveryInfo", AccountName) Then
-                        If IsNumeric(AccountName) Then RecoveryOld = CInt(AccountName)
+                    If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "SaveAutoRecoveryInfo", RegValue) Then
+                        If IsNumeric(RegValue) Then RecoveryOld = CInt(RegValue)
                     End If
                     If RecoveryOld <> 0 Then
                         RegOpenSetValue(HKEY_CURRENT_USER, RegOptions, "SaveAutoRecoveryInfo", REG_DWORD, 0)
                     End If
 
-                    If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "FrequencyToSaveAutoRecoveryInfo", AccountName) Then
-                        If IsNumeric(AccountName) Then ResAutoMinute = CInt(AccountName)
+                    If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegOptions, "FrequencyToSaveAutoRecoveryInfo", RegValue) Then
+                        If IsNumeric(RegValue) Then ResAutoMinute = CInt(RegValue)
                     End If
                     If ResAutoMinute <> 10 Then
                         RegOpenSetValue(HKEY_CURRENT_USER, RegOptions, "FrequencyToSaveAutoRecoveryInfo", REG_DWORD, 10)
@@ -1017,8 +1001,8 @@ ExitFunction:
                 Case 179 'リボン、規定値 0
                     Dim ToolbarsOptions As Integer
                     ToolbarsOptions = -1
-                    If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegToolbars, "QuickAccessToolbarStyle", AccountName) Then
-                        If IsNumeric(AccountName) Then ToolbarsOptions = CInt(AccountName)
+                    If 0 = RegOpenQueryValue(HKEY_CURRENT_USER, RegToolbars, "QuickAccessToolbarStyle", RegValue) Then
+                        If IsNumeric(RegValue) Then ToolbarsOptions = CInt(RegValue)
                     End If
                     If ToolbarsOptions <> 0 Then
                         RegOpenSetValue(HKEY_CURRENT_USER, RegToolbars, "QuickAccessToolbarStyle", REG_DWORD, 0)
@@ -1145,9 +1129,9 @@ ExitFunction:
     End Function
 
     Public Sub DeleteXMLTempFile()
-        Dim ExcelXMLFile As String = GetFolderPath(FolderType.Document) & "\mcastemp" & "*.*"
-        If FileExist(ExcelXMLFile) Then
-            Kill(ExcelXMLFile)
+        Dim XMLTempFiles As String = GetFolderPath(FolderType.Document) & "\mcastemp" & "*.*"
+        If FileExist(XMLTempFiles) Then
+            Kill(XMLTempFiles)
         End If
     End Sub
 

@@ -33,8 +33,8 @@ Module basFunction
 		ErrorDisplayStr = ""
 	End Sub
 	
-	Private Function DbgMsgBox(ByRef str_Renamed As Object) As Short
-		DbgMsgBox = MsgBox(str_Renamed)
+	Private Function DbgMsgBox(ByRef Prompt As Object) As Short
+		DbgMsgBox = MsgBox(Prompt)
 	End Function
 	
 	Private Sub UserMessage(ByRef MessageStr As String)
@@ -715,18 +715,14 @@ ExitCode:
 	''' Sums character codes modulo 1000, so the result stays between 0 and 999 and fits a Short.
 	''' For example, "AB" gives 65 + 66 = 131, and an empty string gives 0.
 	''' </summary>
-	Public Function GetSum(ByRef str_Renamed As String) As Short
+	Public Function GetSum(ByRef Text As String) As Short
 		Dim i As Integer
-		Dim tStr As String
-		Dim tAsc As Integer
 		Dim sSum As Integer
 		
 		On Error GoTo ExitCode
 		sSum = 0
-		For i = 1 To Len(str_Renamed)
-			tStr = Mid(str_Renamed, i, 1)
-			tAsc = Asc(Mid(str_Renamed, i, 1))
-			sSum = (sSum + Asc(Mid(str_Renamed, i, 1))) Mod 1000
+		For i = 1 To Len(Text)
+			sSum = (sSum + Asc(Mid(Text, i, 1))) Mod 1000
 		Next 
 		GetSum = CShort(sSum)
 		Exit Function
