@@ -169,9 +169,9 @@ Module Answer1
         'declare the Q1
 
         On Error Resume Next
-        ' On Error Resume Next swallows every failing COM call. A single-line If whose property
-        ' read throws (for example a missing slide or shape) is skipped as a whole, so Q1 keeps
-        ' its current value and only successful reads can lower it.
+        ' On Error Resume Next swallows every failing COM call. When the condition of a single-line
+        ' If throws (for example on a missing slide or shape), execution resumes inside its Then
+        ' part, so Q1 = False runs and the check fails.
         Q1 = True
 
         'Use the PPTControl.vb defined macro function to minimize the operation windows

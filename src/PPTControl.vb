@@ -415,8 +415,7 @@ ExitFunction:
                     OfficeSharedDir = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles) & "\Common Files\Microsoft Shared\OFFICE14\"
                     ' When the shared PDF export library is missing, BeforePara1 is shown to the
                     ' user as the message.
-                    If System.IO.File.Exists(OfficeSharedDir & "EXP_PDF.DLL") And System.IO.File.Exists(OfficeSharedDir & "EXP_PDF.DLL") Then
-                    Else
+                    If Not System.IO.File.Exists(OfficeSharedDir & "EXP_PDF.DLL") Then
                         System.Windows.Forms.MessageBox.Show(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).BeforePara1, My.Application.Info.Title, _
                                         System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
                     End If
