@@ -450,8 +450,7 @@ Module Answer3
         Dim Res As Object, nStyle As Integer
         Res = ""
         nStyle = -1
-        ' nStyle stays -1 when the value is missing or not
-        ' numeric, and -1 fails.
+        ' nStyle stays -1 when the value is missing or not numeric, and -1 fails.
         If RegOpenQueryValue(HKEY_CURRENT_USER, RegToolbars, "QuickAccessToolbarStyle", Res) = 0 Then
             If IsNumeric(Res) Then nStyle = CInt(Res)
         End If

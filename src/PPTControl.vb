@@ -807,8 +807,8 @@ ExitFunction:
                         ReturnValue = GetWindowText(ReturnHandle, ctitle.Value, Len(ctitle.Value))
                         ' GetWindowText fills a 516-character buffer, and the title is cut at the
                         ' first null. The match is a case-insensitive substring test against
-                        ' AfterPara1. The window is sent WM_CLOSE. Only the first IEFrame window found
-                        ' is checked.
+                        ' AfterPara1. The window is sent WM_CLOSE. Only the first IEFrame window
+                        ' found is checked.
                         SearchWindowTitle = Left(ctitle.Value, InStr(ctitle.Value, Chr(0)) - 1)
                         If InStr(LCase(SearchWindowTitle), LCase(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(KeepCount).AfterPara1)) > 0 Then
                             PostMessage(ReturnHandle, WM_CLOSE, 0, 0)

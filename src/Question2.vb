@@ -395,10 +395,10 @@ Module Question2
         ShikenInfo(nn, mm).QuestionInfo(0).SyouTask = constTask1    '問題を解く
         ShikenInfo(nn, mm).QuestionInfo(0).Point1 = constai1
         ' Before the task, constCopyFile gets two paths. BeforePara1 points into SourceDir, and
-        ' BeforePara2 points into the GetFolderPath(FolderType.Document) folder, the same base the save checks in
-        ' this set use.
+        ' BeforePara2 points into the Documents folder, the same base the save checks in this set
+        ' use.
         ShikenInfo(nn, mm).QuestionInfo(0).BeforeQuestion = constCopyFile
-        ' SourceDir is joined with no separator, so it has to end in one. The GetFolderPath(FolderType.Document)
+        ' SourceDir is joined with no separator, so it has to end in one. The Documents folder
         ' paths instead get a leading backslash added here.
         ShikenInfo(nn, mm).QuestionInfo(0).BeforePara1 = SourceDir & "音楽教室の案内.pptx"
         ShikenInfo(nn, mm).QuestionInfo(0).BeforePara2 = GetFolderPath(FolderType.Document) & "\音楽教室の案内.pptx"

@@ -472,7 +472,7 @@ Module Question3
         ' The ".*" leaves the extension open, so the check is not tied to one file type.
         ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = GetFolderPath(FolderType.Document) & "\" & "第15期営業報告書.*"
         ' A second pattern with a space after 第15期 is also given, so either spelling of the saved
-        ' name is covered. Both patterns look only in the GetFolderPath(FolderType.Document) folder.
+        ' name is covered. Both patterns look only in the Documents folder.
         ShikenInfo(i, j).QuestionInfo(0).AfterPara2 = GetFolderPath(FolderType.Document) & "\" & "第15期 営業報告書.*"
 
         j = j + 1
@@ -663,7 +663,7 @@ Module Question3
         ShikenInfo(i, j).QuestionInfo(0).Point1 = 1
         ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = 108
         ' "記念日PNG*.*" also matches names with extra characters after 記念日PNG. The same pattern is
-        ' given for two folders, GetFolderPath(39) and GetFolderPath(FolderType.Document), so AfterQuestion 108
+        ' given for two folders, GetFolderPath(39) and the Documents folder, so AfterQuestion 108
         ' receives two locations.
         ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = GetFolderPath(39) & "\" & "記念日PNG*.*"
         ShikenInfo(i, j).QuestionInfo(0).AfterPara2 = GetFolderPath(FolderType.Document) & "\" & "記念日PNG*.*"
@@ -758,7 +758,7 @@ Module Question3
         ShikenInfo(i, j).QuestionInfo(0).BeforePara1 = ""
         ShikenInfo(i, j).QuestionInfo(0).BeforePara2 = "このスライドについて.txt"
 
-        ' Code 180 takes four full paths, all under GetFolderPath(FolderType.Document). AfterPara1 is the folder
+        ' Code 180 takes four full paths, all under the Documents folder. AfterPara1 is the folder
         ' name from the instruction, and AfterPara2 is a second folder name without the の.
         ' AfterPara3 and AfterPara4 are a third folder name and the text file set in BeforePara2.
         ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = 180

@@ -322,8 +322,8 @@ ErrExit:
 		On Error GoTo NonExit
 		If FolderName = vbNullString Then Exit Function
 		
-		' A path containing ":" or "\\", or a rooted one, is used as given. Any other path is joined to the Documents
-		' folder with exactly one backslash between them.
+		' A path containing ":" or "\\", or a rooted one, is used as given. Any other path is joined
+		' to the Documents folder with exactly one backslash between them.
 		If (InStr(FolderName, ":") <> 0) Or (InStr(FolderName, "\\") <> 0) Or Path.IsPathRooted(FolderName) Then
 			s = FolderName
 		Else
